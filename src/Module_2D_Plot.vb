@@ -2,11 +2,18 @@ Partial Module Module_2D_Plot
     Public Wind_Edge_Dis = 1
     '定义窗体类型（在Mian Form Load中定义）
     Public Wind_Object As Integer
-    Public Wind_Width
-    Public Wind_Hight
+    Public Wind_Width As Integer
+    Public Wind_Hight As Integer
     Public Color_BackGround As System.Drawing.Color '窗口背景色
     Public BackGround_Clor As Integer
     Public Contour_Clor As Integer
+    ' BackGround_Clor codes, as MainForm_Load and Settings give them.
+    Public Enum cls_Color
+        White = 1
+        Black = 2
+        Gray = 3
+        Light_Blue = 4
+    End Enum
     Public Color_Cyan As System.Drawing.Color = Color.FromArgb(0, 255, 255)
     Public Color_PictureBox As System.Drawing.Color = Color.FromArgb(240, 240, 240) ' 设置PictureBox1.背景(PictureBox默认颜色)
     Public Color_Light_Gray As System.Drawing.Color = Color.FromArgb(190, 190, 190)

@@ -287,4 +287,40 @@ Module Module_Create_Boundary_and_Force_Files
         End If
         '=======================================
     End Sub
+
+    ''' <summary>
+    ''' Load of a boundary or load dialog. Entry i stands for vertex or edge i; only the first
+    ''' num_Model_Polygon_Vertex are enabled. A check box shows its stored check state and a text
+    ''' box its stored number, written with Str as Create_Polygon shows coordinates. The files are
+    ''' then written from the stored values, as Boundary_and_Force_Fix_Line_x_Freedom does.
+    ''' </summary>
+    Public Sub Show_Boundary_Entries(ByVal Entries() As Control, ByVal Values As Object)
+        Enable_Entries(Entries, num_Model_Polygon_Vertex)
+        For i = 1 To 10
+            If TypeOf Entries(i - 1) Is CheckBox Then
+                CType(Entries(i - 1), CheckBox).CheckState = Values(i)
+            Else
+                Entries(i - 1).Text = Str(Values(i))
+            End If
+        Next
+        Create_Boundary_and_Force_Files_for_New_Project(Data_Full_File_name)
+    End Sub
+
+    ''' <summary>
+    ''' Apply of a boundary or load dialog: stores all ten entries (numbers read with CDbl), closes
+    ''' the dialog, redraws the model and writes the files again.
+    ''' </summary>
+    Public Sub Apply_Boundary_Entries(ByVal Dialog As Form, ByVal Entries() As Control, ByVal Values As Object)
+        For i = 1 To 10
+            If TypeOf Entries(i - 1) Is CheckBox Then
+                Values(i) = CInt(CType(Entries(i - 1), CheckBox).CheckState)
+            Else
+                Values(i) = CDbl(Trim(Entries(i - 1).Text))
+            End If
+        Next
+        Dialog.Close()
+        Gra.Clear(Color_BackGround)
+        GUI_Window_PLOT_Model(Zoom, Move_H, Move_V)
+        Create_Boundary_and_Force_Files_for_New_Project(Data_Full_File_name)
+    End Sub
 End Module

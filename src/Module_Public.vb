@@ -6,10 +6,13 @@ Imports System.IO
 Module Module_Public
 
     ''' <summary>
-    ''' Win32 cursor position in screen coordinates. System.Drawing.Point matches the two 32-bit
-    ''' fields of POINT, and the return value is nonzero on success.
+    ''' Cursor position in screen coordinates, taken from Cursor.Position. The return value is
+    ''' nonzero on success.
     ''' </summary>
-    Public Declare Auto Function GetCursorPos Lib "User32.dll" (ByRef lpPoint As Point) As Integer
+    Public Function GetCursorPos(ByRef lpPoint As Point) As Integer
+        lpPoint = Cursor.Position
+        Return 1
+    End Function
 
     '===========================================================================================
     '以下声明公共变量
@@ -1168,6 +1171,27 @@ Module Module_Public
             MainForm.PictureBox_Keywords_OK.Visible = False
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Enables the first n entries of a dialog and greys out the rest.
+    ''' </summary>
+    Sub Enable_Entries(ByVal Entries() As Control, ByVal n As Integer)
+        For i = 1 To Entries.Length
+            Entries(i - 1).Enabled = (i <= n)
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Apply of the crack, inclusion and void dialogs: marks the cracks and flaws as set, closes
+    ''' the dialog, rewrites the keywords file for the solver and redraws the model.
+    ''' </summary>
+    Sub Apply_Cracks_and_Flaws(ByVal Dialog As Form)
+        Indicator_Crack = 1
+        Dialog.Close()
+        Write_Keywords_File()
+        Gra.Clear(Color_BackGround)
+        GUI_Window_PLOT_Model(Zoom, Move_H, Move_V)
     End Sub
 
 End Module
