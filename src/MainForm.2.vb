@@ -264,6 +264,7 @@ Partial Public Class MainForm
             '-----------------------------------------
             proc_Pdf_Manual.StartInfo.FileName = Application.StartupPath & "\documents\PhiPsi_GUI_Help_Manual.pdf"
             proc_Pdf_Manual.StartInfo.CreateNoWindow = True
+            Open_With_System(proc_Pdf_Manual.StartInfo)
             proc_Pdf_Manual.Start()
             '-----------------------------------------
             proc_Pdf_Manual.Close()
@@ -282,6 +283,7 @@ Partial Public Class MainForm
             '-----------------------------------------
             proc_Pdf_Manual.StartInfo.FileName = Application.StartupPath & "\documents\PhiPsi_Keywords_Manual.pdf"
             proc_Pdf_Manual.StartInfo.CreateNoWindow = True
+            Open_With_System(proc_Pdf_Manual.StartInfo)
             proc_Pdf_Manual.Start()
             '-----------------------------------------
             proc_Pdf_Manual.Close()
@@ -291,6 +293,14 @@ Partial Public Class MainForm
             proc_Pdf_Manual.Dispose()
             Throw ex
         End Try
+    End Sub
+
+    Private Sub OpenResultToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles OpenResultToolStripMenuItem.Click
+        ' The work directory opens in the system's file browser, as the Help items open their files.
+        Dim Info As New ProcessStartInfo(Work_Directory)
+        Open_With_System(Info)
+        Process.Start(Info)
+        TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Work directory opened: " & Work_Directory
     End Sub
 
     Private Sub PythonTool1ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles PythonTool1ToolStripMenuItem.Click

@@ -1194,4 +1194,16 @@ Module Module_Public
         GUI_Window_PLOT_Model(Zoom, Move_H, Move_V)
     End Sub
 
+    ''' <summary>
+    ''' Points Info, set to a document or folder, at the program the system opens it with. On Windows
+    ''' the shell does that; elsewhere Mono's shell execute does not reach xdg-open, so xdg-open is
+    ''' started with the path, its backslashes turned into slashes.
+    ''' </summary>
+    Sub Open_With_System(ByVal Info As ProcessStartInfo)
+        If Environment.OSVersion.Platform = PlatformID.Unix Then
+            Info.Arguments = """" & Info.FileName.Replace("", "/") & """"
+            Info.FileName = "xdg-open"
+        End If
+    End Sub
+
 End Module

@@ -1,0 +1,109 @@
+Imports System.Threading
+
+''' <summary>
+''' Runs the program's forms for the tests. Each test runs on a thread of its own, which gets its
+''' own default form instances, and starts the main form as My.MyApplication does.
+''' </summary>
+Friend Module Gui
+
+    Friend ReadOnly Startup As String = Application.StartupPath
+
+    Private Class Application_Start
+        Inherits PhiPsi_GUI.My.MyApplication
+        Function Create_Main_Form() As MainForm
+            OnCreateMainForm()
+            Return MainForm
+        End Function
+    End Class
+
+    Sub Run(ByVal Body As Action(Of MainForm))
+        Dim Failure As Exception = Nothing
+        Dim T As New Thread(
+            Sub()
+                Try
+                    Dim Main As MainForm = New Application_Start().Create_Main_Form()
+                    Main.Show()
+                    Body(Main)
+                Catch ex As Exception
+                    Failure = ex
+                Finally
+                    For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                        f.Dispose()
+                    Next
+                End Try
+            End Sub)
+        T.SetApartmentState(ApartmentState.STA)
+        T.Start()
+        T.Join()
+        If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
+    End Sub
+
+    ''' <summary>Lets the form's timers and events run for the given time.</summary>
+    Sub Pump(ByVal Milliseconds As Integer)
+        Dim Until As Date = Date.Now.AddMilliseconds(Milliseconds)
+        Do While Date.Now < Until
+            Application.DoEvents()
+            Thread.Sleep(5)
+        Loop
+    End Sub
+
+    ''' <summary>The open dialog of type T, as the menu item or button showed it.</summary>
+    Function Dialog(Of T As Form)() As T
+        Return Application.OpenForms.OfType(Of T)().Last()
+    End Function
+
+    ''' <summary>
+    ''' Runs Action and answers the modal dialogs it opens: a message box is closed and its text
+    ''' returned, an open file dialog gets File_To_Open and is accepted.
+    ''' </summary>
+    Function Answering(ByVal Action As Action, Optional ByVal File_To_Open As String = Nothing) As List(Of String)
+        Dim Messages As New List(Of String)
+        Dim Answer As New System.Windows.Forms.Timer With {.Interval = 50}
+        AddHandler Answer.Tick,
+            Sub()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    If f.GetType().Name = "MessageBoxForm" Then
+                        Messages.Add(String.Join(" ", All_Controls(f).Select(Function(c) c.Text)) & " " & f.Text)
+                        f.Close()
+                    ElseIf f.GetType().Name = "DialogForm" Then
+                        All_Controls(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text.EndsWith(".kpp")).Text = File_To_Open
+                        CType(f.AcceptButton, Button).PerformClick()
+                    End If
+                Next
+            End Sub
+        Answer.Start()
+        Try
+            Action()
+        Finally
+            Answer.Dispose()
+        End Try
+        Return Messages
+    End Function
+
+    Private Function All_Controls(ByVal Parent As Control) As IEnumerable(Of Control)
+        Return Parent.Controls.Cast(Of Control).SelectMany(Function(c) {c}.Concat(All_Controls(c)))
+    End Function
+
+    ''' <summary>A new empty work directory.</summary>
+    Function New_Directory() As String
+        Dim Dir As String = IO.Path.Combine(IO.Path.GetTempPath(), "phipsi_" & Guid.NewGuid().ToString("N"))
+        IO.Directory.CreateDirectory(Dir)
+        Return Dir
+    End Function
+
+    ''' <summary>
+    ''' Creates a new project in Dir through the menus, as a user does: analysis settings, the
+    ''' default polygon (a 3 by 1 rectangle) and its mesh.
+    ''' </summary>
+    Sub New_Meshed_Project(ByVal Main As MainForm, ByVal Dir As String)
+        Main.Create_New_Project_ToolStripMenuItem.PerformClick()
+        Dim Settings_Dialog As Analysis_Settings = Dialog(Of Analysis_Settings)()
+        Settings_Dialog.TextBox_Basic_Word_Directory.Text = Dir
+        Settings_Dialog.TextBox_keywords_file.Text = "test.kpp"
+        Settings_Dialog.Button1.PerformClick()
+        Main.CreateToolStripMenuItem.PerformClick()
+        Dialog(Of Create_Polygon)().Button1.PerformClick()
+        Main.PerformMeshingToolStripMenuItem.PerformClick()
+    End Sub
+
+End Module
