@@ -1,12 +1,18 @@
 Imports System.Threading
 
+' The tests share the program's module state, so they run one at a time.
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
 ''' <summary>
-''' Runs the program's forms for the tests. Each test runs on a thread of its own, which gets its
-''' own default form instances, and starts the main form as My.MyApplication does.
+''' Runs the program's forms for the tests, all on one thread, as the program runs them. Each test
+''' starts a new main form as My.MyApplication does, and its forms are disposed at its end.
 ''' </summary>
 Friend Module Gui
 
     Friend ReadOnly Startup As String = Application.StartupPath
+
+    Private ReadOnly Work As New Concurrent.BlockingCollection(Of Action)
+    Private ReadOnly Gui_Thread As Thread = Start_Gui_Thread()
 
     Private Class Application_Start
         Inherits PhiPsi_GUI.My.MyApplication
@@ -16,11 +22,26 @@ Friend Module Gui
         End Function
     End Class
 
-    Sub Run(ByVal Body As Action(Of MainForm))
-        Dim Failure As Exception = Nothing
+    Private Function Start_Gui_Thread() As Thread
         Dim T As New Thread(
             Sub()
+                For Each Item As Action In Work.GetConsumingEnumerable()
+                    Item()
+                Next
+            End Sub) With {.IsBackground = True}
+        T.SetApartmentState(ApartmentState.STA)
+        T.Start()
+        Return T
+    End Function
+
+    Sub Run(ByVal Body As Action(Of MainForm))
+        Dim Failure As Exception = Nothing
+        Dim Done As New ManualResetEventSlim()
+        Work.Add(
+            Sub()
                 Try
+                    ' Each test starts from a program whose keywords are at their defaults.
+                    Keywords_initialize()
                     Dim Main As MainForm = New Application_Start().Create_Main_Form()
                     Main.Show()
                     Body(Main)
@@ -30,11 +51,10 @@ Friend Module Gui
                     For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                         f.Dispose()
                     Next
+                    Done.Set()
                 End Try
             End Sub)
-        T.SetApartmentState(ApartmentState.STA)
-        T.Start()
-        T.Join()
+        Done.Wait()
         If Failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(Failure).Throw()
     End Sub
 
@@ -105,5 +125,19 @@ Friend Module Gui
         Dialog(Of Create_Polygon)().Button1.PerformClick()
         Main.PerformMeshingToolStripMenuItem.PerformClick()
     End Sub
+
+
+    ''' <summary>The values on the line after Keyword in a keywords file, or Nothing.</summary>
+    Function Keyword_Values(ByVal File_Name As String, ByVal Keyword As String) As Double()
+        Dim Lines() As String = IO.File.ReadAllLines(File_Name)
+        Dim k As Integer = Array.FindIndex(Lines, Function(l) l.Trim() = Keyword)
+        If k < 0 Then Return Nothing
+        Return Lines(k + 1).Split(","c).Select(Function(v) Double.Parse(v, Globalization.CultureInfo.InvariantCulture)).ToArray()
+    End Function
+
+    ''' <summary>The node numbers (first value of each line) of a boundary or force file.</summary>
+    Function Nodes_In(ByVal File_Name As String) As Integer()
+        Return IO.File.ReadAllLines(File_Name).Where(Function(l) l.Trim() <> "").Select(Function(l) CInt(l.Trim().Split(" "c)(0))).ToArray()
+    End Function
 
 End Module
