@@ -1,0 +1,84 @@
+''' <summary>
+''' The boundary and load dialogs on the meshed 3 by 1 rectangle. Its vertices 1 to 4 are nodes 1,
+''' 185, 192 and 8; the bottom edge holds nodes 1, 9, ..., 185 and the right edge nodes 185 to 192.
+''' </summary>
+Public Class BoundaryTests
+
+    Private Shared Function Apply(ByVal Menu As Func(Of MainForm, ToolStripMenuItem), ByVal Entry As Integer, ByVal Value As String, ByVal Extension As String) As Integer()
+        Dim Dir As String = Gui.New_Directory()
+        Dim Nodes As Integer() = Nothing
+        Gui.Run(
+            Sub(Main)
+                Gui.New_Meshed_Project(Main, Dir)
+                Menu(Main).PerformClick()
+                Dim Dialog As Form = Application.OpenForms.Cast(Of Form).Last()
+                Dim Box As Control = Dialog.Controls.Find(If(Value Is Nothing, "CheckBox", "TextBox") & Entry, True).Single()
+                Assert.True(Box.Enabled)
+                If Value Is Nothing Then CType(Box, CheckBox).Checked = True Else Box.Text = Value
+                Dialog.Controls.Find("Button1", True).Cast(Of Button).Single().PerformClick()
+                Assert.True(Dialog.IsDisposed)
+                ' The model is drawn again with the new entry.
+                Assert.Equal(3, Wind_Object)
+                Nodes = Gui.Nodes_In(IO.Path.Combine(Dir, "example" & Extension))
+            End Sub)
+        Return Nodes
+    End Function
+
+    <Fact>
+    Sub Fix_x_of_a_point_writes_its_node()
+        Assert.Equal({1}, Apply(Function(m) m.Fix_point_x_SettingToolStripMenuItem, 1, Nothing, ".boux"))
+    End Sub
+
+    <Fact>
+    Sub Fix_y_of_a_point_writes_its_node()
+        Assert.Equal({185}, Apply(Function(m) m.Fix_point_y_SettingToolStripMenuItem, 2, Nothing, ".bouy"))
+    End Sub
+
+    <Fact>
+    Sub Fix_x_of_a_line_writes_its_nodes()
+        Assert.Equal(Enumerable.Range(185, 8), Apply(Function(m) m.Fix_line_x_SettingToolStripMenuItem, 2, Nothing, ".boux"))
+    End Sub
+
+    <Fact>
+    Sub Fix_y_of_a_line_writes_its_nodes()
+        Assert.Equal(Enumerable.Range(0, 24).Select(Function(k) 8 * k + 1), Apply(Function(m) m.Fix_line_y_SettingToolStripMenuItem, 1, Nothing, ".bouy"))
+    End Sub
+
+    <Fact>
+    Sub X_force_on_a_point_writes_its_node_and_value()
+        Assert.Equal({192}, Apply(Function(m) m.Apply_force_point_x_ToolStripMenuItem, 3, "10", ".focx"))
+        Assert.Equal(10.0, Foc_x(192))
+    End Sub
+
+    <Fact>
+    Sub Y_force_on_a_point_writes_its_node_and_value()
+        Assert.Equal({8}, Apply(Function(m) m.Apply_force_point_y_ToolStripMenuItem, 4, "-5", ".focy"))
+        Assert.Equal(-5.0, Foc_y(8))
+    End Sub
+
+    <Fact>
+    Sub Pressure_on_a_line_shares_its_load_among_the_line_nodes()
+        ' Line 3 runs from (3, 1) to (0, 1): 3 x 2 shared by its 24 nodes, halved at both ends, and
+        ' pointing down.
+        Assert.Equal(24, Apply(Function(m) m.Apply_pressure_ToolStripMenuItem, 3, "2", ".focy").Length)
+        Assert.Equal(-0.25, Foc_y(16), 9)
+        Assert.Equal(-0.125, Foc_y(8), 9)
+        Assert.Equal(-0.125, Foc_y(192), 9)
+    End Sub
+
+    <Fact>
+    Sub Cancel_keeps_the_stored_entries()
+        Gui.Run(
+            Sub(Main)
+                Main.Fix_line_y_SettingToolStripMenuItem.PerformClick()
+                Dim Dialog As Boundary_and_Force_Fix_Line_y_Freedom = Gui.Dialog(Of Boundary_and_Force_Fix_Line_y_Freedom)()
+                ' Only the edges of the polygon (4 after a new start) can be picked.
+                Assert.False(Dialog.CheckBox5.Enabled)
+                Dialog.CheckBox1.Checked = True
+                Dialog.Button2.PerformClick()
+                Assert.True(Dialog.IsDisposed)
+                Assert.Equal(0, Model_Polygon_Vertex_Boundary_Line_y(1))
+            End Sub)
+    End Sub
+
+End Class
