@@ -92,10 +92,10 @@ Partial Module Module_2D_Plot
         For k = 0 To 9
             Dim Value_k As Double = Value_Max - (Value_Max - Value_Min) * k / 9
             Using Brush_Box As New SolidBrush(Contour_Color(Value_k, Value_Min, Value_Max, Color_Low, Color_High))
-                Gra.FillRectangle(Brush_Box, Wind_Width - 190, 80 + 20 * k, 20, 20)
+                Gra.FillRectangle(Brush_Box, Wind_Width - 190, 70 + 10 * k, 20, 10)
             End Using
-            Gra.DrawRectangle(Pen_Black_1, Wind_Width - 190, 80 + 20 * k, 20, 20)
-            Gra.DrawString(Format(Value_k, "0.000E+00"), Frong_Song_9, Brush_Text, Wind_Width - 165, 84 + 20 * k)
+            Gra.DrawRectangle(Pen_Black_1, Wind_Width - 190, 70 + 10 * k, 20, 10)
+            Gra.DrawString(Format(Value_k, "0.000E+00"), Frong_Song_8, Brush_Text, Wind_Width - 165, 69 + 10 * k)
         Next
 
         Call GUI_Window_PLOT_Info()

@@ -140,4 +140,31 @@ Friend Module Gui
         Return IO.File.ReadAllLines(File_Name).Where(Function(l) l.Trim() <> "").Select(Function(l) CInt(l.Trim().Split(" "c)(0))).ToArray()
     End Function
 
+
+    ''' <summary>
+    ''' Writes the result files of a step for the current mesh: ux, uy at each node in .disn_Step
+    ''' and, when Stress is given, xx, yy, xy and Mises stress in .strn_Step.
+    ''' </summary>
+    Sub Write_Results(ByVal Dir As String, ByVal Step_Num As Integer, ByVal Disp As Func(Of Double, Double, Double()),
+                      Optional ByVal Stress As Func(Of Double, Double, Double()) = Nothing)
+        Dim Inv As Globalization.CultureInfo = Globalization.CultureInfo.InvariantCulture
+        Dim Disn As New Text.StringBuilder, Strn As New Text.StringBuilder
+        For i = 1 To Num_Node
+            Dim u As Double() = Disp(G_X_NODES(i), G_Y_NODES(i))
+            Disn.AppendLine(String.Format(Inv, "{0},{1},{2}", i, u(0), u(1)))
+            If Stress IsNot Nothing Then
+                Dim s As Double() = Stress(G_X_NODES(i), G_Y_NODES(i))
+                Strn.AppendLine(String.Format(Inv, "{0} {1} {2} {3} {4}", i, s(0), s(1), s(2), s(3)))
+            End If
+        Next
+        IO.File.WriteAllText(IO.Path.Combine(Dir, "example.disn_" & Step_Num), Disn.ToString())
+        If Stress IsNot Nothing Then IO.File.WriteAllText(IO.Path.Combine(Dir, "example.strn_" & Step_Num), Strn.ToString())
+    End Sub
+
+    ''' <summary>The colours of the plot's pixels within 10 pixels left and right of (x, y).</summary>
+    Function Colors_Near(ByVal x As Integer, ByVal y As Integer) As List(Of Integer)
+        Dim Image As Drawing.Bitmap = CType(Bmp, Drawing.Bitmap)
+        Return Enumerable.Range(x - 10, 21).Select(Function(k) Image.GetPixel(k, y).ToArgb()).ToList()
+    End Function
+
 End Module
