@@ -370,7 +370,10 @@ Partial Public Class MainForm
             ' The timestamp has one-second resolution, so two screenshots taken in the same second
             ' share a name and the later one overwrites the earlier.
             Dim Name_Image As Object = Trim(Work_Directory) & "\" & Trim(Filename) & "_" & Date.Now.ToString("yy-M-d-H-m-s") & ".png"
-            PictureBox1.Image.Save(Name_Image, Imaging.ImageFormat.Png)
+            ' The image goes through a file stream, whose path is mapped like every other file's.
+            Using Shot As IO.Stream = IO.File.Create(Name_Image)
+                PictureBox1.Image.Save(Shot, Imaging.ImageFormat.Png)
+            End Using
             TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Screenshot saved: " + Name_Image
         End If
     End Sub

@@ -83,7 +83,8 @@ Friend Module Gui
             Sub()
                 For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
                     If f.GetType().Name = "MessageBoxForm" Then
-                        Messages.Add(String.Join(" ", All_Controls(f).Select(Function(c) c.Text)) & " " & f.Text)
+                        ' The message box draws its text itself and keeps it in a field of its own.
+                        Messages.Add(String.Join(" ", f.GetType().GetFields(Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Where(Function(x) x.FieldType Is GetType(String)).Select(Function(x) x.GetValue(f))))
                         f.Close()
                     ElseIf f.GetType().Name = "DialogForm" Then
                         All_Controls(f).OfType(Of ComboBox).First(Function(c) c.GetType() Is GetType(ComboBox) AndAlso c.Text.EndsWith(".kpp")).Text = File_To_Open
