@@ -1201,7 +1201,7 @@ Module Module_Public
     ''' </summary>
     Sub Open_With_System(ByVal Info As ProcessStartInfo)
         If Environment.OSVersion.Platform = PlatformID.Unix Then
-            Info.Arguments = """" & Info.FileName.Replace("", "/") & """"
+            Info.Arguments = """" & Info.FileName.Replace("\", "/") & """"
             Info.FileName = "xdg-open"
         End If
     End Sub

@@ -40,8 +40,15 @@ Friend Module Gui
         Work.Add(
             Sub()
                 Try
-                    ' Each test starts from a program whose keywords are at their defaults.
+                    ' Each test starts from a program whose keywords and project flags are at
+                    ' their defaults.
                     Keywords_initialize()
+                    Key_New_Project = 0
+                    Key_New_Project_Model = 0
+                    Key_New_Project_Mesh = 0
+                    Key_New_Project_Boundary = 0
+                    Key_New_Project_Force = 0
+                    Key_New_Project_Material = 0
                     Dim Main As MainForm = New Application_Start().Create_Main_Form()
                     Main.Show()
                     Body(Main)
