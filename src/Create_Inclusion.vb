@@ -1,10 +1,10 @@
+''' <summary>
+''' Circular inclusions: each is x, y, radius and material number.
+''' </summary>
 Public Class Create_Inclusion
 
     Private Sub Create_Inclusion_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        For i = 1 To 8
-            Entries(i - 1).Text = Str(Model_Initial_Inclusion(i, 1)) + "," + Str(Model_Initial_Inclusion(i, 2)) + "," +
-                Str(Model_Initial_Inclusion(i, 3)) + "," + Str(Model_Initial_Inclusion(i, 4))
-        Next
+        Show_Rows(Entries(), Model_Initial_Inclusion)
         NumericUpDown1.Value = Model_Num_Inclusion
         Enable_Entries(Entries(), Model_Num_Inclusion)
     End Sub
@@ -16,13 +16,7 @@ Public Class Create_Inclusion
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Model_Num_Inclusion = NumericUpDown1.Value
         num_Circ_Incl = Model_Num_Inclusion
-        ' Each inclusion is x, y, radius and material number.
-        For i = 1 To Model_Num_Inclusion
-            Dim split_string() As String = Split(Trim(Entries(i - 1).Text), ",")
-            For k = 1 To 4
-                Model_Initial_Inclusion(i, k) = CDbl(split_string(k - 1))
-            Next
-        Next
+        Store_Rows(Entries(), Model_Initial_Inclusion, Model_Num_Inclusion)
         Apply_Cracks_and_Flaws(Me)
     End Sub
 

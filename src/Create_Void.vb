@@ -1,9 +1,10 @@
+''' <summary>
+''' Circular voids: each is x, y and radius.
+''' </summary>
 Public Class Create_Void
 
     Private Sub Create_Void_Load(sender As Object, e As EventArgs) Handles MyBase.Load
-        For i = 1 To 8
-            Entries(i - 1).Text = Str(Model_Initial_Void(i, 1)) + "," + Str(Model_Initial_Void(i, 2)) + "," + Str(Model_Initial_Void(i, 3))
-        Next
+        Show_Rows(Entries(), Model_Initial_Void)
         NumericUpDown1.Value = Model_Num_Void
         Enable_Entries(Entries(), Model_Num_Void)
     End Sub
@@ -15,13 +16,7 @@ Public Class Create_Void
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Model_Num_Void = NumericUpDown1.Value
         num_Hole = Model_Num_Void
-        ' Each void is x, y and radius.
-        For i = 1 To Model_Num_Void
-            Dim split_string() As String = Split(Trim(Entries(i - 1).Text), ",")
-            For k = 1 To 3
-                Model_Initial_Void(i, k) = CDbl(split_string(k - 1))
-            Next
-        Next
+        Store_Rows(Entries(), Model_Initial_Void, Model_Num_Void)
         Apply_Cracks_and_Flaws(Me)
     End Sub
 

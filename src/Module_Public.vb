@@ -1183,6 +1183,27 @@ Module Module_Public
     End Sub
 
     ''' <summary>
+    ''' Shows row i of Values (columns 1 and up) in entry i as "v1,v2,...", numbers written with Str.
+    ''' </summary>
+    Sub Show_Rows(ByVal Entries() As Control, ByVal Values(,) As Double)
+        For i = 1 To Entries.Length
+            Entries(i - 1).Text = String.Join(",", Enumerable.Range(1, Values.GetUpperBound(1)).Select(Function(k) Str(Values(i, k))))
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' Stores entries 1 to Count into the rows of Values, their values read with Split and CDbl.
+    ''' </summary>
+    Sub Store_Rows(ByVal Entries() As Control, ByVal Values(,) As Double, ByVal Count As Integer)
+        For i = 1 To Count
+            Dim split_string() As String = Split(Trim(Entries(i - 1).Text), ",")
+            For k = 1 To Values.GetUpperBound(1)
+                Values(i, k) = CDbl(split_string(k - 1))
+            Next
+        Next
+    End Sub
+
+    ''' <summary>
     ''' Apply of the crack, inclusion and void dialogs: marks the cracks and flaws as set, closes
     ''' the dialog, rewrites the keywords file for the solver and redraws the model.
     ''' </summary>
