@@ -65,13 +65,13 @@ Module Module_Create_Boundary_and_Force_Files
                     End If
                     '--------------------------------------------------------------------------
                     If Model_Polygon_Vertex_Boundary_Line_x(i) = 1 Then
-                        ' Edge i joins vertex i to vertex i+1. Slot 10 closes back to vertex 1.
-                        If i < 10 Then
+                        ' Edge i joins vertex i to vertex i+1; the last edge closes back to vertex 1.
+                        If i <> num_Model_Polygon_Vertex Then
                             xa1(1) = Model_Polygon_Vertex(i, 1)
                             xa1(2) = Model_Polygon_Vertex(i, 2)
                             xa2(1) = Model_Polygon_Vertex(i + 1, 1)
                             xa2(2) = Model_Polygon_Vertex(i + 1, 2)
-                        ElseIf i = 10 Then
+                        ElseIf i = num_Model_Polygon_Vertex Then
                             xa1(1) = Model_Polygon_Vertex(i, 1)
                             xa1(2) = Model_Polygon_Vertex(i, 2)
                             xa2(1) = Model_Polygon_Vertex(1, 1)
@@ -89,12 +89,12 @@ Module Module_Create_Boundary_and_Force_Files
                     End If
                     '--------------------------------------------------------------------------
                     If Model_Polygon_Vertex_Boundary_Line_y(i) = 1 Then
-                        If i < 10 Then
+                        If i <> num_Model_Polygon_Vertex Then
                             xa1(1) = Model_Polygon_Vertex(i, 1)
                             xa1(2) = Model_Polygon_Vertex(i, 2)
                             xa2(1) = Model_Polygon_Vertex(i + 1, 1)
                             xa2(2) = Model_Polygon_Vertex(i + 1, 2)
-                        ElseIf i = 10 Then
+                        ElseIf i = num_Model_Polygon_Vertex Then
                             xa1(1) = Model_Polygon_Vertex(i, 1)
                             xa1(2) = Model_Polygon_Vertex(i, 2)
                             xa2(1) = Model_Polygon_Vertex(1, 1)
@@ -148,12 +148,12 @@ Module Module_Create_Boundary_and_Force_Files
                     '--------------------------------------------------------------------------
                     'Model_Polygon_Vertex_Boundary_Pressure
                     If Model_Polygon_Vertex_Boundary_Pressure(i) <> 0.0 Then
-                        If i < 10 Then
+                        If i <> num_Model_Polygon_Vertex Then
                             xa1(1) = Model_Polygon_Vertex(i, 1)
                             xa1(2) = Model_Polygon_Vertex(i, 2)
                             xa2(1) = Model_Polygon_Vertex(i + 1, 1)
                             xa2(2) = Model_Polygon_Vertex(i + 1, 2)
-                        ElseIf i = 10 Then
+                        ElseIf i = num_Model_Polygon_Vertex Then
                             xa1(1) = Model_Polygon_Vertex(i, 1)
                             xa1(2) = Model_Polygon_Vertex(i, 2)
                             xa2(1) = Model_Polygon_Vertex(1, 1)

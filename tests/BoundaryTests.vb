@@ -81,4 +81,30 @@ Public Class BoundaryTests
             End Sub)
     End Sub
 
+    <Fact>
+    Sub The_last_line_closes_the_polygon_back_to_its_first_vertex()
+        ' A rectangle away from the origin: line 4 runs from (1, 3) to (1, 1), nodes 1 to 8.
+        Dim Dir As String = Gui.New_Directory()
+        Gui.Run(
+            Sub(Main)
+                Main.Create_New_Project_ToolStripMenuItem.PerformClick()
+                Gui.Dialog(Of Analysis_Settings)().TextBox_Basic_Word_Directory.Text = Dir
+                Gui.Dialog(Of Analysis_Settings)().Button1.PerformClick()
+                Main.CreateToolStripMenuItem.PerformClick()
+                Dim Polygon As Create_Polygon = Gui.Dialog(Of Create_Polygon)()
+                Polygon.Vertex1_TextBox.Text = "1,1"
+                Polygon.Vertex2_TextBox.Text = "4,1"
+                Polygon.Vertex3_TextBox.Text = "4,3"
+                Polygon.Vertex4_TextBox.Text = "1,3"
+                Polygon.Button1.PerformClick()
+                Main.PerformMeshingToolStripMenuItem.PerformClick()
+                Main.Fix_line_x_SettingToolStripMenuItem.PerformClick()
+                Gui.Dialog(Of Boundary_and_Force_Fix_Line_x_Freedom)().CheckBox4.Checked = True
+                Gui.Dialog(Of Boundary_and_Force_Fix_Line_x_Freedom)().Button1.PerformClick()
+                Dim Nodes As Integer() = Gui.Nodes_In(IO.Path.Combine(Dir, "example.boux"))
+                Assert.True(Nodes.Length > 2)
+                Assert.All(Nodes, Sub(n) Assert.Equal(1.0, G_X_NODES(n), 9))
+            End Sub)
+    End Sub
+
 End Class
