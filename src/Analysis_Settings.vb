@@ -38,10 +38,11 @@ Public Class Analysis_Settings
     End Sub
 
     ''' <summary>
-    ''' Any warning whose result is stored in DialogResult stops the file write and the close
-    ''' further down. Whichever button the user presses, the stored result is no longer None.
+    ''' Each Save starts from DialogResult None. Any warning whose result is stored in DialogResult
+    ''' stops the file write and the close further down, whichever button the user presses.
     ''' </summary>
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
+        DialogResult = Windows.Forms.DialogResult.None
         Name_Control_File_no_Folder = Trim(TextBox_keywords_file.Text)
         ' The keywords file path uses the application startup folder, not the working directory.
         Name_Control_File = Application.StartupPath + "\" + Name_Control_File_no_Folder

@@ -99,14 +99,14 @@ Public Class Create_Polygon
         '===================================================================================
         '获取最大座标值和最小座标值
 
-        Max_X_Coor = 0
-        Max_Y_Coor = 0
-        Min_X_Coor = 0
-        Min_Y_Coor = 0
+        Max_X_Coor = Model_Polygon_Vertex(1, 1)
+        Max_Y_Coor = Model_Polygon_Vertex(1, 2)
+        Min_X_Coor = Model_Polygon_Vertex(1, 1)
+        Min_Y_Coor = Model_Polygon_Vertex(1, 2)
 
 
-        ' The extents start at zero rather than at the first vertex, so the box always contains
-        ' the origin. For example, x values from 2 to 5 give Min_X_Coor 0 and Max_X_Coor 5.
+        ' The extents start at the first vertex. For example, x values from 2 to 5 give
+        ' Min_X_Coor 2 and Max_X_Coor 5.
         If Key_Polygon <> -1 Then
             ' Only the first num_Model_Polygon_Vertex vertices count here, although all ten were
             ' read above.

@@ -361,8 +361,13 @@ Partial Public Class MainForm
         '1.Show menssage.
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Meshing in process..."
         '2.Meshing
-        If num_Model_Polygon_Vertex = 4 Then
+        ' The generator meshes a 4-vertex polygon and warns of more than 4 or fewer than 3; with 3
+        ' it would take a stale fourth vertex. No other count is meshed, read or plotted.
+        If num_Model_Polygon_Vertex <> 3 Then
             Mesh_Generator_Polygon_4_Vertices()
+        End If
+        If num_Model_Polygon_Vertex <> 4 Then
+            Exit Sub
         End If
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Meshing done."
         '3.Show plot mesh.

@@ -245,7 +245,10 @@ Partial Public Class MainForm
             ' The data path is Work_Directory and Filename, trimmed and joined with a backslash.
             ' For example, " C:\run " and "beam" give "C:\run\beam".
             Data_Full_File_name = Trim(Work_Directory) & "\" & Trim(Filename)
-            If (Key_Type_2D = 1 Or Key_Type_2D = 2) Then
+            ' Where Read_Keywords_File found no *.elem or *.node file it has warned, and the open goes
+            ' on without reading the mesh and boundary files.
+            Dim Mesh_Found As Boolean = My.Computer.FileSystem.FileExists(Data_Full_File_name & ".elem") And My.Computer.FileSystem.FileExists(Data_Full_File_name & ".node")
+            If (Key_Type_2D = 1 Or Key_Type_2D = 2) And Mesh_Found Then
                 Read_Elements_and_Nodes(Data_Full_File_name)
                 Read_Boundary_and_Force(Data_Full_File_name)
             End If
@@ -253,8 +256,10 @@ Partial Public Class MainForm
                 ' The dialog result is ignored, so choosing Cancel does not stop the 3D data from
                 ' being read.
                 MessageBox.Show("WARNING :: 3D problem is not supported yet!", "PhiPsi WARNING", MessageBoxButtons.OKCancel, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button3)
-                Read_Elements_and_Nodes_3D(Data_Full_File_name)
-                Read_Boundary_and_Force_3D(Data_Full_File_name)
+                If Mesh_Found Then
+                    Read_Elements_and_Nodes_3D(Data_Full_File_name)
+                    Read_Boundary_and_Force_3D(Data_Full_File_name)
+                End If
                 ToolStripDropDownButton_Model.Enabled = True
             End If
             Wind_Object = 0

@@ -171,10 +171,9 @@ Partial Module Module_2D_Plot
         Dim Bian_Sign As Double
         Dim Point1 As New Point, Point2 As New Point, Point3 As New Point
         Dim Vertex_Pos As Point
-        ' Constraint and load flags are read for indices 1 to 10 regardless of
-        ' num_Model_Polygon_Vertex. Index i refers to vertex i, or to the edge that starts at
-        ' vertex i.
-        For i = 1 To 10
+        ' Constraint and load flags are read for indices 1 to num_Model_Polygon_Vertex. Index i
+        ' refers to vertex i, or to the edge that starts at vertex i.
+        For i = 1 To num_Model_Polygon_Vertex
             '顶点限制符号绘制（X）--------------------------
             If (Model_Polygon_Vertex_Boundary_Point_x(i) = 1) Then
 
@@ -243,7 +242,7 @@ Partial Module Module_2D_Plot
         Next
 
         '绘制边界线限制的符号-------------------------------------------
-        For j = 1 To 10
+        For j = 1 To num_Model_Polygon_Vertex
             '限制(X)
             If (Model_Polygon_Vertex_Boundary_Line_x(j) = 1) Then
                 If (j <> num_Model_Polygon_Vertex) Then
@@ -338,7 +337,7 @@ Partial Module Module_2D_Plot
         Next
 
         '绘制集中力-------------------------------------------------------
-        For i = 1 To 10
+        For i = 1 To num_Model_Polygon_Vertex
             '力X
             If (Math.Abs(Model_Polygon_Vertex_Boundary_Point_Force_x(i)) > 0.0000000001) Then
                 Vertex_Pos.X = Polygon_Currx(i)
@@ -451,7 +450,7 @@ Partial Module Module_2D_Plot
 
         '绘制均布载荷-------------------------------------------------------
         Dim m As Integer
-        For i = 1 To 10
+        For i = 1 To num_Model_Polygon_Vertex
             ' Only the presence of pressure is shown, not its sign or size: an 8 × 8 pixel red
             ' square outline at each of the NNN points along the edge.
             If (Math.Abs(Model_Polygon_Vertex_Boundary_Pressure(i)) > 0.0000000001) Then '存在均布压力
@@ -504,11 +503,6 @@ Partial Module Module_2D_Plot
 
         For i = 1 To Model_Num_Crack
             For j = 1 To 6
-                ' The point count becomes the last index at which both coordinates are nonzero.
-                ' Earlier indices are drawn up to that count whatever they hold.
-                If (Model_Initial_Cracks(i, j, 1) <> 0 And Model_Initial_Cracks(i, j, 2) <> 0) Then
-                    Model_num_Points_of_initial_Crack(i) = j
-                End If
                 ' Every slot from 1 to 6 is transformed, including ones past the counted points,
                 ' but only counted points are connected below.
                 vv = Model_Initial_Cracks(i, j, 1) - Origin_x
@@ -577,22 +571,17 @@ Partial Module Module_2D_Plot
             ' column 3, so column 3 acts as a radius in model units under the outline's scale.
             ' With delta_x = 20, Wind_Width = 800, zoom 0.85 and a radius of 1, the radius comes
             ' out at 34 pixels.
-            If (i = 1) Then
-                '按|XY坐标最大的进行,如X轴大于Y轴，则按X轴最大算，且按照原来单位圆的方法
-                '否则按Y轴最大值算，但还是按原来单位圆的方法
-                ttt1 = Model_Initial_Void(i, 1) + Model_Initial_Void(i, 3)
-                vv = ttt1 - Origin_x
-                If delta_y >= delta_x Then
-                    iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Hight) / delta_y + Wind_Width * Move_H_Sign
-                ElseIf delta_y < delta_x Then
-                    iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
-                End If
-
-                Length_Ning = iii1 - x_after_YASUO_Void(1)
+            '按|XY坐标最大的进行,如X轴大于Y轴，则按X轴最大算，且按照原来单位圆的方法
+            '否则按Y轴最大值算，但还是按原来单位圆的方法
+            ttt1 = Model_Initial_Void(i, 1) + Model_Initial_Void(i, 3)
+            vv = ttt1 - Origin_x
+            If delta_y >= delta_x Then
+                iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Hight) / delta_y + Wind_Width * Move_H_Sign
+            ElseIf delta_y < delta_x Then
+                iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
             End If
-        Next
 
-        For i = 1 To Model_Num_Void
+            Length_Ning = iii1 - x_after_YASUO_Void(i)
             x1 = x_after_YASUO_Void(i)
             y1 = y_after_YASUO_Void(i)
             ' Holes are filled with a background-contrasting colour over the already filled
@@ -624,20 +613,15 @@ Partial Module Module_2D_Plot
                 x_after_YASUO_Inclusion(i) = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
                 y_after_YASUO_Inclusion(i) = Wind_Hight - (Wind_Hight / 2 + (ww * Zoom_Sign * Wind_Width) / delta_x + Wind_Hight * Move_V_Sign)
             End If
-            If (i = 1) Then
-                ttt1 = Model_Initial_Inclusion(i, 1) + Model_Initial_Inclusion(i, 3)
-                vv = ttt1 - Origin_x
-                If delta_y >= delta_x Then
-                    iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Hight) / delta_y + Wind_Width * Move_H_Sign
-                ElseIf delta_y < delta_x Then
-                    iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
-                End If
-
-                Length_Ning = iii1 - x_after_YASUO_Inclusion(1)
+            ttt1 = Model_Initial_Inclusion(i, 1) + Model_Initial_Inclusion(i, 3)
+            vv = ttt1 - Origin_x
+            If delta_y >= delta_x Then
+                iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Hight) / delta_y + Wind_Width * Move_H_Sign
+            ElseIf delta_y < delta_x Then
+                iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
             End If
-        Next
 
-        For i = 1 To Model_Num_Inclusion
+            Length_Ning = iii1 - x_after_YASUO_Inclusion(i)
             x1 = x_after_YASUO_Inclusion(i)
             y1 = y_after_YASUO_Inclusion(i)
             ' Column 4 picks the fill colour for types 1 to 6. Any other type gets only its label,

@@ -89,10 +89,10 @@ Partial Module Module_2D_Plot
 
         'Centro_x: X coordinate center of the model.
         'Centro_y: Y coordinate center of the model.
-        Centro_x = Min_X_Coor + Model_Width / 2
+        Centro_x = Min_X_Coor_New + Model_Width / 2
         ' Points are measured from this centre before scaling, so zoom grows the drawing around
         ' it.
-        Centro_y = Min_Y_Coor + Model_Height / 2
+        Centro_y = Min_Y_Coor_New + Model_Height / 2
 
         'Enlarge the model.
         ReDim DispX_Currx(Num_Node), DispY_Curry(Num_Node)

@@ -61,8 +61,8 @@ Partial Module Module_2D_Plot
         Move_Curry = 0.2 * c_Move_V
         Dim Model_Width As Double = Max_X_Coor_New - Min_X_Coor_New
         Dim Model_Height As Double = Max_Y_Coor_New - Min_Y_Coor_New
-        Dim Centro_x As Double = Min_X_Coor + Model_Width / 2
-        Dim Centro_y As Double = Min_Y_Coor + Model_Height / 2
+        Dim Centro_x As Double = Min_X_Coor_New + Model_Width / 2
+        Dim Centro_y As Double = Min_Y_Coor_New + Model_Height / 2
         Dim Scale As Double
         If Model_Height >= Model_Width Then
             Scale = Zoom_Rate * Wind_Hight / Model_Height

@@ -34,9 +34,9 @@ Module Module_Create_Boundary_and_Force_Files
             '================================================================================
             '一、施加边界
             If Key_New_Project_Boundary = 1 Then
-                ' Vertex slots 1 to 10 are scanned. A support matches nodes by point equality, and
-                ' marking a node twice has no further effect.
-                For i = 1 To 10
+                ' Vertex slots 1 to num_Model_Polygon_Vertex are scanned. A support matches nodes
+                ' by point equality, and marking a node twice has no further effect.
+                For i = 1 To num_Model_Polygon_Vertex
                     '--------------------------------------------------------------------------
                     If Model_Polygon_Vertex_Boundary_Point_x(i) = 1 Then
                         x = Model_Polygon_Vertex(i, 1)
@@ -116,7 +116,7 @@ Module Module_Create_Boundary_and_Force_Files
             '================================================================================
             '二、施加集中力
             If Key_New_Project_Force = 1 Then
-                For i = 1 To 10
+                For i = 1 To num_Model_Polygon_Vertex
                     '--------------------------------------------------------------------------
                     If Model_Polygon_Vertex_Boundary_Point_Force_x(i) <> 0.0 Then
                         x = Model_Polygon_Vertex(i, 1)
@@ -126,9 +126,8 @@ Module Module_Create_Boundary_and_Force_Files
                             GComp_y = G_Y_NODES(j)
                             Call Tool_Yes_Points_Equal(x, y, GComp_x, GComp_y, Integer_Temp_2)
                             If Integer_Temp_2 = 1 Then
-                                ' This is plain assignment, so when several vertex slots match one
-                                ' node, the last slot wins.
-                                IFOCX(j) = Model_Polygon_Vertex_Boundary_Point_Force_x(i)
+                                ' Each load adds to what the node already holds.
+                                IFOCX(j) = IFOCX(j) + Model_Polygon_Vertex_Boundary_Point_Force_x(i)
                             End If
                         Next j
                     End If
@@ -141,7 +140,7 @@ Module Module_Create_Boundary_and_Force_Files
                             GComp_y = G_Y_NODES(j)
                             Call Tool_Yes_Points_Equal(x, y, GComp_x, GComp_y, Integer_Temp_2)
                             If Integer_Temp_2 = 1 Then
-                                IFOCY(j) = Model_Polygon_Vertex_Boundary_Point_Force_y(i)
+                                IFOCY(j) = IFOCY(j) + Model_Polygon_Vertex_Boundary_Point_Force_y(i)
                             End If
                         Next j
                     End If
@@ -175,11 +174,11 @@ Module Module_Create_Boundary_and_Force_Files
                                 Integer_Temp(j) = 1
                             End If
                         Next j
-                        ' The total edge load, L times the pressure, is shared equally among the
-                        ' nodes found on the edge. With L = 4, pressure 10 and 5 nodes, each node
-                        ' gets 8. If no node lies on the edge, the division gives infinity, but no
-                        ' node is flagged, so nothing is applied.
-                        F_Total = L * Model_Polygon_Vertex_Boundary_Pressure(i) / SUM_Node
+                        ' The total edge load, L times the pressure, is shared among the n nodes
+                        ' found on the edge: each of the n - 1 spans carries L * p / (n - 1), half
+                        ' to each of its nodes. With L = 4, pressure 10 and 5 nodes, the interior
+                        ' nodes get 10 and the two end nodes 5.
+                        F_Total = L * Model_Polygon_Vertex_Boundary_Pressure(i) / (SUM_Node - 1)
                         ' The load is the edge direction turned 90 degrees counter-clockwise. An
                         ' edge running along +x gets a purely +y load, and one running along +y
                         ' gets a purely -x load.
@@ -187,10 +186,8 @@ Module Module_Create_Boundary_and_Force_Files
                         '--------------------------------------------------------------------------------------------
                         For j = 1 To Num_Node
                             If Integer_Temp(j) = 1 Then
-                                ' Plain assignment replaces any earlier load on these nodes,
-                                ' including a point force already placed at vertex i.
-                                IFOCX(j) = F_Total * -1.0 * Math.Sin(Rad_alpha)
-                                IFOCY(j) = F_Total * +1.0 * Math.Cos(Rad_alpha)
+                                IFOCX(j) = IFOCX(j) + F_Total * -1.0 * Math.Sin(Rad_alpha)
+                                IFOCY(j) = IFOCY(j) + F_Total * +1.0 * Math.Cos(Rad_alpha)
                             End If
                         Next j
                         '\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\
@@ -200,12 +197,11 @@ Module Module_Create_Boundary_and_Force_Files
                             GComp_y = G_Y_NODES(j)
                             Call Tool_Yes_Points_Equal(xa1(1), xa1(2), GComp_x, GComp_y, Integer_Temp_4)
                             Call Tool_Yes_Points_Equal(xa2(1), xa2(2), GComp_x, GComp_y, Integer_Temp_5)
-                            ' The two end nodes keep half the equal share, so in the example above
-                            ' they get 4 each. This halves whatever those nodes hold now, so where
-                            ' two loaded edges meet, only half of the later edge's share remains.
+                            ' The two end nodes keep half of this edge's share, so where two
+                            ' loaded edges meet, the corner holds half of each.
                             If Integer_Temp_4 = 1 Or Integer_Temp_5 = 1 Then
-                                IFOCX(j) = IFOCX(j) / 2.0
-                                IFOCY(j) = IFOCY(j) / 2.0
+                                IFOCX(j) = IFOCX(j) - F_Total * -1.0 * Math.Sin(Rad_alpha) / 2.0
+                                IFOCY(j) = IFOCY(j) - F_Total * +1.0 * Math.Cos(Rad_alpha) / 2.0
                             End If
                         Next j
                         '\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\\

@@ -238,15 +238,15 @@ Module Module_Public
 
         Mesh_Precision = 5  '初始化Model网格划分精度
 
-        Array.Clear(Model_Polygon_Vertex_Boundary_Point_x, 0, 10)   'Clear the content.
-        Array.Clear(Model_Polygon_Vertex_Boundary_Point_y, 0, 10)
-        Array.Clear(Model_Polygon_Vertex_Boundary_Line_x, 0, 10)
-        Array.Clear(Model_Polygon_Vertex_Boundary_Line_y, 0, 10)
+        Array.Clear(Model_Polygon_Vertex_Boundary_Point_x, 0, 11)   'Clear the content.
+        Array.Clear(Model_Polygon_Vertex_Boundary_Point_y, 0, 11)
+        Array.Clear(Model_Polygon_Vertex_Boundary_Line_x, 0, 11)
+        Array.Clear(Model_Polygon_Vertex_Boundary_Line_y, 0, 11)
 
 
-        Array.Clear(Model_Polygon_Vertex_Boundary_Point_Force_x, 0, 10)
-        Array.Clear(Model_Polygon_Vertex_Boundary_Point_Force_y, 0, 10)
-        Array.Clear(Model_Polygon_Vertex_Boundary_Pressure, 0, 10)
+        Array.Clear(Model_Polygon_Vertex_Boundary_Point_Force_x, 0, 11)
+        Array.Clear(Model_Polygon_Vertex_Boundary_Point_Force_y, 0, 11)
+        Array.Clear(Model_Polygon_Vertex_Boundary_Pressure, 0, 11)
 
         'Clear加强后处理结点========================================
         Array.Clear(Post_Enriched_Nodes, 0, Post_Enriched_Nodes.Length)
@@ -257,7 +257,7 @@ Module Module_Public
         Array.Clear(Circ_Inclu_Coor, 0, Circ_Inclu_Coor.Length)
         Model_Num_Crack = 0
         Array.Clear(Model_Initial_Cracks, 0, Model_Initial_Cracks.Length)
-        Array.Clear(Model_num_Points_of_initial_Crack, 0, 5)
+        Array.Clear(Model_num_Points_of_initial_Crack, 0, 6)
 
         Model_Num_Inclusion = 0
         Array.Clear(Model_Initial_Inclusion, 0, Model_Initial_Inclusion.Length)
@@ -550,8 +550,8 @@ Module Module_Public
     ''' <summary>
     ''' Boundary files hold one node number per line, stored in entry order. Force files hold "node
     ''' value" pairs, and the value is stored at that node's index. Num_Foc_x therefore counts
-    ''' lines, not distinct nodes, and a repeated node keeps its last value. Foc_x is not cleared
-    ''' here, so nodes absent from the file keep their earlier values.
+    ''' lines, not distinct nodes, and a repeated node keeps its last value. Foc_x and Foc_y are
+    ''' cleared first, so nodes absent from the file hold no load.
     ''' </summary>
     Sub Read_Boundary_and_Force(file_name)
         '读入所有的边界节点号
@@ -590,6 +590,8 @@ Module Module_Public
         End Using
 
         Num_Foc_x = 0
+        Array.Clear(Foc_x, 0, Foc_x.Length)
+        Array.Clear(Foc_y, 0, Foc_y.Length)
         Using sr As TextReader = File.OpenText(file_foc_x)
             txt_line = sr.ReadLine()
             Do While Not txt_line Is Nothing   '没有读到文件尾

@@ -58,12 +58,76 @@ Public Class BoundaryTests
 
     <Fact>
     Sub Pressure_on_a_line_shares_its_load_among_the_line_nodes()
-        ' Line 3 runs from (3, 1) to (0, 1): 3 x 2 shared by its 24 nodes, halved at both ends, and
-        ' pointing down.
+        ' Line 3 runs from (3, 1) to (0, 1): 3 x 2 over its 23 spans between 24 nodes, halved at
+        ' both ends, and pointing down.
         Assert.Equal(24, Apply(Function(m) m.Apply_pressure_ToolStripMenuItem, 3, "2", ".focy").Length)
-        Assert.Equal(-0.25, Foc_y(16), 9)
-        Assert.Equal(-0.125, Foc_y(8), 9)
-        Assert.Equal(-0.125, Foc_y(192), 9)
+        Assert.Equal(-6.0 / 23, Foc_y(16), 9)
+        Assert.Equal(-3.0 / 23, Foc_y(8), 9)
+        Assert.Equal(-3.0 / 23, Foc_y(192), 9)
+        Assert.Equal(-6.0, Foc_y.Sum(), 9)
+    End Sub
+
+    ''' <summary>Opens a load dialog from its menu item, sets its text box Entry and applies it.</summary>
+    Private Shared Sub Enter(ByVal Item As ToolStripMenuItem, ByVal Entry As Integer, ByVal Value As String)
+        Item.PerformClick()
+        Dim Dialog As Form = Application.OpenForms.Cast(Of Form).Last()
+        Dialog.Controls.Find("TextBox" & Entry, True).Single().Text = Value
+        Dialog.Controls.Find("Button1", True).Cast(Of Button).Single().PerformClick()
+    End Sub
+
+    <Fact>
+    Sub Point_forces_and_pressures_at_one_node_add_up()
+        ' Vertex 3 (node 192) takes Fx 50 and Fy -100 and ends lines 2 (x = 3, 8 nodes, pressed
+        ' towards -x) and 3 (y = 1, 24 nodes, pressed down), both under pressure 2.
+        Gui.Run(
+            Sub(Main)
+                Gui.New_Meshed_Project(Main, Gui.New_Directory())
+                Enter(Main.Apply_force_point_x_ToolStripMenuItem, 3, "50")
+                Enter(Main.Apply_force_point_y_ToolStripMenuItem, 3, "-100")
+                Enter(Main.Apply_pressure_ToolStripMenuItem, 2, "2")
+                Enter(Main.Apply_pressure_ToolStripMenuItem, 3, "2")
+                Assert.Equal(50.0 - 2.0 / 7 / 2, Foc_x(192), 9)
+                Assert.Equal(-100.0 - 6.0 / 23 / 2, Foc_y(192), 9)
+                Assert.Equal(50.0 - 1 * 2.0, Foc_x.Sum(), 9)
+                Assert.Equal(-100.0 - 3 * 2.0, Foc_y.Sum(), 9)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub A_moved_pressure_leaves_only_its_new_line_loaded()
+        Gui.Run(
+            Sub(Main)
+                Gui.New_Meshed_Project(Main, Gui.New_Directory())
+                Enter(Main.Apply_pressure_ToolStripMenuItem, 1, "2")
+                Main.Apply_pressure_ToolStripMenuItem.PerformClick()
+                Dim Dialog As Boundary_and_Force_Pressure = Gui.Dialog(Of Boundary_and_Force_Pressure)()
+                Dialog.TextBox1.Text = "0"
+                Dialog.TextBox3.Text = "2"
+                Dialog.Button1.PerformClick()
+                ' Line 1 (y = 0, nodes 1, 9, ..., 185) is free again; line 3 presses down.
+                Assert.Equal(0.0, Foc_y(9))
+                Assert.Equal(-6.0, Foc_y.Sum(), 9)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub A_load_beyond_a_smaller_polygon_is_not_written()
+        ' A pentagon whose vertex 5 is (0, 1), node 8, takes Fy -100 there; the polygon then goes
+        ' back to the 4-vertex rectangle.
+        Dim Dir As String = Gui.New_Directory()
+        Gui.Run(
+            Sub(Main)
+                Gui.New_Meshed_Project(Main, Dir)
+                Gui.Create_Polygon_Of(Main, "0,0", "3,0", "3,1", "1.5,1.5", "0,1")
+                Enter(Main.Apply_force_point_y_ToolStripMenuItem, 5, "-100")
+                Assert.Equal({8}, Gui.Nodes_In(IO.Path.Combine(Dir, "example.focy")))
+                Gui.Create_Polygon_Of(Main, "0,0", "3,0", "3,1", "0,1")
+                Main.Apply_force_point_y_ToolStripMenuItem.PerformClick()
+                Assert.False(Gui.Dialog(Of Boundary_and_Force_Force_Point_y)().TextBox5.Enabled)
+                Gui.Dialog(Of Boundary_and_Force_Force_Point_y)().Button1.PerformClick()
+                Assert.Empty(Gui.Nodes_In(IO.Path.Combine(Dir, "example.focy")))
+                Assert.Equal(0.0, Foc_y(8))
+            End Sub)
     End Sub
 
     <Fact>
@@ -87,16 +151,8 @@ Public Class BoundaryTests
         Dim Dir As String = Gui.New_Directory()
         Gui.Run(
             Sub(Main)
-                Main.Create_New_Project_ToolStripMenuItem.PerformClick()
-                Gui.Dialog(Of Analysis_Settings)().TextBox_Basic_Word_Directory.Text = Dir
-                Gui.Dialog(Of Analysis_Settings)().Button1.PerformClick()
-                Main.CreateToolStripMenuItem.PerformClick()
-                Dim Polygon As Create_Polygon = Gui.Dialog(Of Create_Polygon)()
-                Polygon.Vertex1_TextBox.Text = "1,1"
-                Polygon.Vertex2_TextBox.Text = "4,1"
-                Polygon.Vertex3_TextBox.Text = "4,3"
-                Polygon.Vertex4_TextBox.Text = "1,3"
-                Polygon.Button1.PerformClick()
+                Gui.New_Project(Main, Dir)
+                Gui.Create_Polygon_Of(Main, "1,1", "4,1", "4,3", "1,3")
                 Main.PerformMeshingToolStripMenuItem.PerformClick()
                 Main.Fix_line_x_SettingToolStripMenuItem.PerformClick()
                 Gui.Dialog(Of Boundary_and_Force_Fix_Line_x_Freedom)().CheckBox4.Checked = True

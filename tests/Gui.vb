@@ -119,21 +119,37 @@ Friend Module Gui
         Return Dir
     End Function
 
-    ''' <summary>
-    ''' Creates a new project in Dir through the menus, as a user does: analysis settings, the
-    ''' default polygon (a 3 by 1 rectangle) and its mesh.
-    ''' </summary>
-    Sub New_Meshed_Project(ByVal Main As MainForm, ByVal Dir As String)
+    ''' <summary>Creates a new project in Dir through its analysis settings, as a user does.</summary>
+    Sub New_Project(ByVal Main As MainForm, ByVal Dir As String)
         Main.Create_New_Project_ToolStripMenuItem.PerformClick()
         Dim Settings_Dialog As Analysis_Settings = Dialog(Of Analysis_Settings)()
         Settings_Dialog.TextBox_Basic_Word_Directory.Text = Dir
         Settings_Dialog.TextBox_keywords_file.Text = "test.kpp"
         Settings_Dialog.Button1.PerformClick()
+    End Sub
+
+    ''' <summary>
+    ''' Creates a new project in Dir through the menus, as a user does: analysis settings, the
+    ''' default polygon (a 3 by 1 rectangle) and its mesh.
+    ''' </summary>
+    Sub New_Meshed_Project(ByVal Main As MainForm, ByVal Dir As String)
+        New_Project(Main, Dir)
         Main.CreateToolStripMenuItem.PerformClick()
         Dialog(Of Create_Polygon)().Button1.PerformClick()
         Main.PerformMeshingToolStripMenuItem.PerformClick()
     End Sub
 
+
+    ''' <summary>Creates the polygon of the given vertices ("x,y") through the Create polygon dialog.</summary>
+    Sub Create_Polygon_Of(ByVal Main As MainForm, ByVal ParamArray Vertices() As String)
+        Main.CreateToolStripMenuItem.PerformClick()
+        Dim Polygon As Create_Polygon = Dialog(Of Create_Polygon)()
+        Polygon.TextBox1.Text = CStr(Vertices.Length)
+        For i = 1 To Vertices.Length
+            Polygon.Controls.Find("Vertex" & i & "_TextBox", True).Single().Text = Vertices(i - 1)
+        Next
+        Polygon.Button1.PerformClick()
+    End Sub
 
     ''' <summary>The values on the line after Keyword in a keywords file, or Nothing.</summary>
     Function Keyword_Values(ByVal File_Name As String, ByVal Keyword As String) As Double()
@@ -169,10 +185,15 @@ Friend Module Gui
         If Stress IsNot Nothing Then IO.File.WriteAllText(IO.Path.Combine(Dir, "example.strn_" & Step_Num), Strn.ToString())
     End Sub
 
+    ''' <summary>The colours of the plot's pixels in row y.</summary>
+    Function Row(ByVal y As Integer) As List(Of Integer)
+        Dim Image As Drawing.Bitmap = CType(Bmp, Drawing.Bitmap)
+        Return Enumerable.Range(0, Image.Width).Select(Function(x) Image.GetPixel(x, y).ToArgb()).ToList()
+    End Function
+
     ''' <summary>The colours of the plot's pixels within 10 pixels left and right of (x, y).</summary>
     Function Colors_Near(ByVal x As Integer, ByVal y As Integer) As List(Of Integer)
-        Dim Image As Drawing.Bitmap = CType(Bmp, Drawing.Bitmap)
-        Return Enumerable.Range(x - 10, 21).Select(Function(k) Image.GetPixel(k, y).ToArgb()).ToList()
+        Return Row(y).GetRange(x - 10, 21)
     End Function
 
 End Module

@@ -23,6 +23,24 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
+    Sub Save_after_a_corrected_warning_writes_the_keywords_file()
+        Gui.Run(
+            Sub(Main)
+                IO.File.Delete(Kpp)
+                Main.Create_New_Project_ToolStripMenuItem.PerformClick()
+                Dim Dialog As Analysis_Settings = Gui.Dialog(Of Analysis_Settings)()
+                Dialog.TextBox_Basic_Word_Directory.Text = Gui.New_Directory()
+                Dialog.TextBox_keywords_file.Text = ""
+                Assert.Contains(Gui.Answering(Sub() Dialog.Button1.PerformClick()), Function(m) m.Contains("keywords file has not been defined"))
+                Assert.False(IO.File.Exists(Kpp))
+                Dialog.TextBox_keywords_file.Text = "test.kpp"
+                Dialog.Button1.PerformClick()
+                Assert.True(Dialog.IsDisposed)
+                Assert.True(IO.File.Exists(Kpp))
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub Perform_meshing_writes_the_mesh_of_the_polygon()
         Dim Dir As String = Gui.New_Directory()
         Gui.Run(
@@ -79,6 +97,20 @@ Public Class ProjectTests
                 Assert.Equal(5000000000.0, Gui.Keyword_Values(Kpp, "*Material_Para_2")(0))
                 Gui.Pump(300)
                 Assert.True(Main.ToolStripButton_Solve.Enabled)
+            End Sub)
+    End Sub
+
+    <Fact>
+    Sub Meshing_a_polygon_of_five_vertices_warns_and_writes_no_mesh()
+        Dim Dir As String = Gui.New_Directory()
+        Gui.Run(
+            Sub(Main)
+                Gui.New_Project(Main, Dir)
+                Gui.Create_Polygon_Of(Main, "0,0", "3,0", "3,1", "1.5,1.5", "0,1")
+                Assert.Contains(Gui.Answering(Sub() Main.PerformMeshingToolStripMenuItem.PerformClick()), Function(m) m.Contains("more than 4 vertices"))
+                Assert.False(IO.File.Exists(IO.Path.Combine(Dir, "example.node")))
+                Assert.Equal(0, Key_New_Project_Mesh)
+                Assert.DoesNotContain("Meshing done.", Main.TextBox_Main.Text)
             End Sub)
     End Sub
 

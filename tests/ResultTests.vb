@@ -22,6 +22,22 @@ Public Class ResultTests
     End Sub
 
     <Fact>
+    Sub A_shifted_deformed_mesh_is_centred_in_the_plot()
+        Gui.Run(
+            Sub(Main)
+                Dim Dir As String = Gui.New_Directory()
+                Gui.New_Meshed_Project(Main, Dir)
+                ' Every node moves 0.002 right, drawn 100 times larger: the mesh spans x = 0.2 to 3.2.
+                Gui.Write_Results(Dir, 1, Function(x, y) {0.002, 0})
+                Gui.Pump(300)
+                Main.ToolStripButton_Plot_Deformation.PerformClick()
+                Dim Row As List(Of Integer) = Gui.Row(Wind_Hight \ 2)
+                Dim Mesh As Integer = Drawing.Color.Cyan.ToArgb()
+                Assert.InRange(Row.IndexOf(Mesh) + Row.LastIndexOf(Mesh), Wind_Width - 4, Wind_Width + 4)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub Set_post_step_picks_the_step_the_deformation_plot_reads()
         Gui.Run(
             Sub(Main)

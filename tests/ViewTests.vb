@@ -66,11 +66,24 @@ Public Class ViewTests
     End Sub
 
     <Fact>
+    Sub A_model_away_from_the_origin_is_drawn_as_at_the_origin()
+        Gui.Run(
+            Sub(Main)
+                Dim Fill As Integer = Drawing.Color.PaleTurquoise.ToArgb()
+                Gui.Create_Polygon_Of(Main, "0,0", "3,0", "3,1", "0,1")
+                Dim At_Origin As Integer = Gui.Row(Wind_Hight \ 2).FindAll(Function(c) c = Fill).Count
+                Assert.True(At_Origin > Wind_Width \ 2)
+                Gui.Create_Polygon_Of(Main, "1000,1000", "1003,1000", "1003,1001", "1000,1001")
+                Assert.InRange(Gui.Row(Wind_Hight \ 2).FindAll(Function(c) c = Fill).Count, At_Origin - 2, At_Origin + 2)
+            End Sub)
+    End Sub
+
+    <Fact>
     Sub Zoom_and_moves_stay_within_five_steps_and_fit_resets_them()
         Gui.Run(
             Sub(Main)
                 Gui.New_Meshed_Project(Main, Gui.New_Directory())
-                Dim Row As Func(Of List(Of Integer)) = Function() Enumerable.Range(0, Wind_Width).Select(Function(x) CType(Bmp, Drawing.Bitmap).GetPixel(x, Wind_Hight \ 2).ToArgb()).ToList()
+                Dim Row As Func(Of List(Of Integer)) = Function() Gui.Row(Wind_Hight \ 2)
                 Dim Before As List(Of Integer) = Row()
                 Main.ToolStripButton_Zoom_In.PerformClick()
                 Assert.NotEqual(Before, Row())
