@@ -194,20 +194,20 @@ Public Class Create_Polygon
     Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
 
         ' Keeps the count at 3 or more, the smallest polygon.
-        If CInt(TextBox1.Text) <= 3 Then
+        If Val(TextBox1.Text) <= 3 Then
             TextBox1.Text = 3
         Else
-            TextBox1.Text = CInt(TextBox1.Text) - 1
+            TextBox1.Text = Val(TextBox1.Text) - 1
         End If
 
     End Sub
 
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Ten is the ceiling because the dialog has only ten vertex boxes.
-        If CInt(TextBox1.Text) >= 10 Then
+        If Val(TextBox1.Text) >= 10 Then
             TextBox1.Text = 10
         Else
-            TextBox1.Text = CInt(TextBox1.Text) + 1
+            TextBox1.Text = Val(TextBox1.Text) + 1
         End If
 
     End Sub
@@ -222,7 +222,8 @@ Public Class Create_Polygon
 
     Private Sub TextBox1_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox1.TextChanged
         ' Setting Text here raises TextChanged again with the clamped value, which then passes
-        ' both tests. Non-numeric text makes CInt throw.
+        ' both tests. Empty or non-numeric text, as while a new count is typed, changes nothing.
+        If Not IsNumeric(TextBox1.Text) Then Exit Sub
         If CInt(TextBox1.Text) <= 3 Then
             TextBox1.Text = 3
         End If

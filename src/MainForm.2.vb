@@ -46,6 +46,7 @@ Partial Public Class MainForm
         ToolStripButton_List.Enabled = False
         ToolStripButton_Set_Post_Step.Enabled = False
         ToolStripButton_Plot_mesh.Enabled = False
+        ToolStripButton_Solve.Enabled = False
         ToolStripSplitButton_Meshing.Enabled = False
         '-----------------------------------------------
         ToolStripDropDownButton_Analysis_Settings.Enabled = True
@@ -107,6 +108,18 @@ Partial Public Class MainForm
     Private Sub ClearAllToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles ClearAllToolStripMenuItem.Click
         '1.Clear result files
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Trying to clear all data..."
+        ' The kernel process is touched only while Stop is enabled, because that is the only state
+        ' in which a run has been started and Proc_Fortran_Kernal refers to it. The run is ended
+        ' before its files are deleted, and Stop is switched off so that Timer1 does not take the
+        ' end of the run for a finished solve and enable Solve again.
+        If ToolStripButton_Stop.Enabled Then
+            If Not Proc_Fortran_Kernal.HasExited Then
+                Proc_Fortran_Kernal.Kill()
+                Proc_Fortran_Kernal.WaitForExit()
+                TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Fortran kernal killed."
+            End If
+            ToolStripButton_Stop.Enabled = False
+        End If
         Clear_Result_Files_of_Current_Project()
         ' The existence check means a second Clear All does not fail on a control file that is
         ' already gone.
@@ -137,7 +150,7 @@ Partial Public Class MainForm
         ToolStripButton_List.Enabled = False
         ToolStripButton_Set_Post_Step.Enabled = False
         ToolStripButton_Plot_mesh.Enabled = False
-        ' Unlike the new-project reset, Clear All also disables Solve. Timer1 switches it back on
+        ' Clear All disables Solve, as the new-project reset does. Timer1 switches it back on
         ' only after every required flag is 1 again.
         ToolStripButton_Solve.Enabled = False
         ToolStripSplitButton_Meshing.Enabled = False
@@ -154,14 +167,6 @@ Partial Public Class MainForm
         ClearAllToolStripMenuItem.Enabled = False
         Keywords_initialize()
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "All keywords initialized."
-        ' The kernel process is touched only while Stop is enabled, because that is the only state
-        ' in which a run has been started and Proc_Fortran_Kernal refers to it.
-        If ToolStripButton_Stop.Enabled Then
-            If Not Proc_Fortran_Kernal.HasExited Then
-                Proc_Fortran_Kernal.Kill()
-                TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Fortran kernal killed."
-            End If
-        End If
         '------------------------------------------------------------------------
         Indicator_Model = 0
         Indicator_Mesh = 0
@@ -361,11 +366,9 @@ Partial Public Class MainForm
         '1.Show menssage.
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Meshing in process..."
         '2.Meshing
-        ' The generator meshes a 4-vertex polygon and warns of more than 4 or fewer than 3; with 3
-        ' it would take a stale fourth vertex. No other count is meshed, read or plotted.
-        If num_Model_Polygon_Vertex <> 3 Then
-            Mesh_Generator_Polygon_4_Vertices()
-        End If
+        ' The generator meshes a 4-vertex polygon and warns of more or fewer vertices. No other
+        ' count is meshed, read or plotted.
+        Mesh_Generator_Polygon_4_Vertices()
         If num_Model_Polygon_Vertex <> 4 Then
             Exit Sub
         End If

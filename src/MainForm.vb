@@ -51,7 +51,7 @@ Partial Public Class MainForm
 
         ' 2D models draw into the bitmap; 3D models are redrawn through OpenGL instead.
         If (Key_Type_2D = 1 Or Key_Type_2D = 2) Then
-            Gra.Clear(Me.BackColor)
+            Gra.Clear(Color_BackGround)
             GUI_Window_Replot(Zoom, Move_H, Move_V)
         End If
 
@@ -278,9 +278,8 @@ Partial Public Class MainForm
 
     Private Sub ToolStripButton_Solve_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton_Solve.Click
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Trying to start PhiPsi fortran kernal..."
-        ' Stop is enabled before launch. The exit handler relies on Stop being enabled to know
-        ' that Proc_Fortran_Kernal was set.
-        ToolStripButton_Stop.Enabled = True
+        ' Stop is enabled only once the launch succeeds. The exit handler relies on Stop being
+        ' enabled to know that Proc_Fortran_Kernal was set.
         ToolStripButton_Solve.Enabled = False
         Dim Info As ProcessStartInfo = New ProcessStartInfo
         Info.FileName = Application.StartupPath + "\" + "PhiPsi_Win64.exe"
@@ -298,6 +297,7 @@ Partial Public Class MainForm
         Info.WindowStyle = ProcessWindowStyle.Normal
         ' Process.Start does not wait, so the GUI stays responsive while the solver runs.
         Proc_Fortran_Kernal = Process.Start(Info)
+        ToolStripButton_Stop.Enabled = True
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "PhiPsi fortran kernal Is runing..."
         ' Later result plots start again from the first step.
         Post_Step = 1

@@ -62,7 +62,7 @@ Module Module_3D_Plot
             Gl.glClearColor(0.0F, 0.0F, 0.0F, 0.0F)
             Color_BackGround = Color.Black
         ElseIf BackGround_Clor = cls_Color.Gray Then
-            Gl.glClearColor(0.941F, 0.941F, 0.941F, 0.0F)
+            Gl.glClearColor(0.745F, 0.745F, 0.745F, 0.0F)
             Color_BackGround = Color_Light_Gray
         ElseIf BackGround_Clor = cls_Color.Light_Blue Then
             Gl.glClearColor(0.941F, 1.0F, 1.0F, 0.0F)
@@ -70,7 +70,7 @@ Module Module_3D_Plot
         End If
 
         Gl.glClear(Gl.GL_COLOR_BUFFER_BIT Or Gl.GL_DEPTH_BUFFER_BIT)
-        Gl.glViewport(0, 0, MainForm.Width, MainForm.Height)
+        Gl.glViewport(0, 0, MainForm.SimpleOpenGlControl1.Width, MainForm.SimpleOpenGlControl1.Height)
         Gl.glMatrixMode(Gl.GL_PROJECTION)
         Gl.glLoadIdentity()
         ' The far plane follows the control's width, so the depth range grows with the window. For
@@ -103,7 +103,7 @@ Module Module_3D_Plot
             Gl.glClearColor(0.0F, 0.0F, 0.0F, 0.0F)
             Color_BackGround = Color.Black
         ElseIf BackGround_Clor = cls_Color.Gray Then
-            Gl.glClearColor(0.941F, 0.941F, 0.941F, 0.0F)
+            Gl.glClearColor(0.745F, 0.745F, 0.745F, 0.0F)
             Color_BackGround = Color_Light_Gray
         ElseIf BackGround_Clor = cls_Color.Light_Blue Then
             Gl.glClearColor(0.941F, 1.0F, 1.0F, 0.0F)
@@ -111,7 +111,7 @@ Module Module_3D_Plot
         End If
 
         Gl.glClear(Gl.GL_COLOR_BUFFER_BIT Or Gl.GL_DEPTH_BUFFER_BIT)
-        Gl.glViewport(0, 0, MainForm.Width, MainForm.Height)
+        Gl.glViewport(0, 0, MainForm.SimpleOpenGlControl1.Width, MainForm.SimpleOpenGlControl1.Height)
         Gl.glMatrixMode(Gl.GL_PROJECTION)
         Gl.glLoadIdentity()
         Gl.glOrtho(-10, 10, -10, 10, 0, -MainForm.SimpleOpenGlControl1.Width / 2.0) '对垂直于屏幕的轴进行了缩放
@@ -128,6 +128,7 @@ Module Module_3D_Plot
     ''' </summary>
     Public Sub OpenGL_Plot_Coor_Axis()
         Dim axis_len As Double = 2
+        Gl.glPushMatrix()
         Gl.glLineWidth(4.0F)
 
         ' GL_LINES joins vertices in pairs, so each axis is three segments: the shaft and two
@@ -165,7 +166,9 @@ Module Module_3D_Plot
         Gl.glPushName(1) 'Load name
         Gl.glColor3f(1.0F, 0.0F, 0.0F)
         Gl.glPointSize(1000.0F)
+        Gl.glBegin(Gl.GL_POINTS)
         Gl.glVertex3f(0.0F, 0.0F, 0.0F)
+        Gl.glEnd()
         Gl.glPopName()
         Gl.glPopMatrix()
 
@@ -193,6 +196,7 @@ Module Module_3D_Plot
         Gl.glTranslatef(0.0F, -0.1 * axis_len, 0.0F)
         glPrint3D("Z", 0.3 * axis_len, 0.05)
         Gl.glTranslatef(0.0F, 0.0F, -1.2 * axis_len)
+        Gl.glPopMatrix()
     End Sub
 
 
@@ -238,7 +242,7 @@ Module Module_3D_Plot
             Gl.glClearColor(0.0F, 0.0F, 0.0F, 0.0F)
             Color_BackGround = Color.Black
         ElseIf BackGround_Clor = cls_Color.Gray Then
-            Gl.glClearColor(0.941F, 0.941F, 0.941F, 0.0F)
+            Gl.glClearColor(0.745F, 0.745F, 0.745F, 0.0F)
             Color_BackGround = Color_Light_Gray
         ElseIf BackGround_Clor = cls_Color.Light_Blue Then
             Gl.glClearColor(0.941F, 1.0F, 1.0F, 0.0F)
@@ -246,7 +250,7 @@ Module Module_3D_Plot
         End If
 
         Gl.glClear(Gl.GL_COLOR_BUFFER_BIT Or Gl.GL_DEPTH_BUFFER_BIT)
-        Gl.glViewport(0, 0, MainForm.Width, MainForm.Height)
+        Gl.glViewport(0, 0, MainForm.SimpleOpenGlControl1.Width, MainForm.SimpleOpenGlControl1.Height)
         Gl.glMatrixMode(Gl.GL_PROJECTION)
         Gl.glLoadIdentity()
         Gl.glOrtho(-10, 10, -10, 10, 0, -MainForm.SimpleOpenGlControl1.Width / 2.0) '对垂直于屏幕的轴进行了缩放

@@ -7,8 +7,8 @@ Module Module_Mesh_Generator
             MessageBox.Show("WARNING :: The polygon has more than 4 vertices!", "PhiPsi WARNING", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
             Exit Sub
         End If
-        If num_Model_Polygon_Vertex < 3 Then
-            MessageBox.Show("WARNING :: The polygon has fewer than 3 vertices!", "PhiPsi WARNING", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
+        If num_Model_Polygon_Vertex < 4 Then
+            MessageBox.Show("WARNING :: The polygon has fewer than 4 vertices!", "PhiPsi WARNING", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
             Exit Sub
         End If
         '====================================================

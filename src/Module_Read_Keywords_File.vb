@@ -182,9 +182,10 @@ Module Module_Read_Keywords_File
         End If
         '
         '进行数据赋值
-        For i = 1 To num_Input_Info
+        For i = 1 To num_Input_Info - 1
             ' A keyword matches when its entry starts with the given text, and its value is always
-            ' the next entry. Where one name begins another, the first branch that matches wins.
+            ' the next entry, so a last entry has no value and is not read as a keyword. Where one
+            ' name begins another, the shorter name's branch leaves out the longer name.
             If Left(Input_Info(i), 9) = "*Filename" Then
                 Filename = Input_Info(i + 1)
             ElseIf Left(Input_Info(i), 15) = "*Work_Directory" Then
@@ -251,11 +252,11 @@ Module Module_Read_Keywords_File
                 f_d_Curve_node_num = Input_Info(i + 1)
             ElseIf Left(Input_Info(i), 22) = "*Coh_Constitutive_type" Then
                 Coh_Constitutive_type = Input_Info(i + 1)
-            ElseIf Left(Input_Info(i), 20) = "*Coh_Width_Critical1" Then
+            ElseIf Left(Input_Info(i), 20) = "*Coh_Width_Critical1" AndAlso Left(Input_Info(i), 22) <> "*Coh_Width_Critical1_T" Then
                 Coh_Width_Critical1 = Input_Info(i + 1)
-            ElseIf Left(Input_Info(i), 20) = "*Coh_Width_Critical2" Then
+            ElseIf Left(Input_Info(i), 20) = "*Coh_Width_Critical2" AndAlso Left(Input_Info(i), 22) <> "*Coh_Width_Critical2_T" Then
                 Coh_Width_Critical2 = Input_Info(i + 1)
-            ElseIf Left(Input_Info(i), 15) = "*Coh_f_Ultimate" Then
+            ElseIf Left(Input_Info(i), 15) = "*Coh_f_Ultimate" AndAlso Left(Input_Info(i), 17) <> "*Coh_f_Ultimate_T" Then
                 Coh_f_Ultimate = Input_Info(i + 1)
             ElseIf Left(Input_Info(i), 19) = "*Coh_Tangential_Key" Then
                 ' Going through CDbl first lets the value be written as "1.0". CInt then rounds to

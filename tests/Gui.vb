@@ -144,6 +144,8 @@ Friend Module Gui
     Sub Create_Polygon_Of(ByVal Main As MainForm, ByVal ParamArray Vertices() As String)
         Main.CreateToolStripMenuItem.PerformClick()
         Dim Polygon As Create_Polygon = Dialog(Of Create_Polygon)()
+        ' The count box is emptied before the new count is typed, as a user does.
+        Polygon.TextBox1.Clear()
         Polygon.TextBox1.Text = CStr(Vertices.Length)
         For i = 1 To Vertices.Length
             Polygon.Controls.Find("Vertex" & i & "_TextBox", True).Single().Text = Vertices(i - 1)

@@ -101,7 +101,7 @@ Public Class ProjectTests
     End Sub
 
     <Fact>
-    Sub Meshing_a_polygon_of_five_vertices_warns_and_writes_no_mesh()
+    Sub Meshing_a_polygon_of_other_than_four_vertices_warns_and_writes_no_mesh()
         Dim Dir As String = Gui.New_Directory()
         Gui.Run(
             Sub(Main)
@@ -111,6 +111,9 @@ Public Class ProjectTests
                 Assert.False(IO.File.Exists(IO.Path.Combine(Dir, "example.node")))
                 Assert.Equal(0, Key_New_Project_Mesh)
                 Assert.DoesNotContain("Meshing done.", Main.TextBox_Main.Text)
+                Gui.Create_Polygon_Of(Main, "0,0", "3,0", "0,1")
+                Assert.Contains(Gui.Answering(Sub() Main.PerformMeshingToolStripMenuItem.PerformClick()), Function(m) m.Contains("fewer than 4 vertices"))
+                Assert.False(IO.File.Exists(IO.Path.Combine(Dir, "example.node")))
             End Sub)
     End Sub
 

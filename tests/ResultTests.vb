@@ -130,6 +130,13 @@ Public Class ResultTests
                 Main.ToolStripButton_Stop.PerformClick()
                 Assert.True(Main.ToolStripButton_Solve.Enabled)
                 Assert.False(Main.ToolStripButton_Stop.Enabled)
+                ' Clear All during a run ends it, and Solve stays off for the cleared project.
+                Main.ToolStripButton_Solve.PerformClick()
+                Main.ClearAllToolStripMenuItem.PerformClick()
+                Assert.True(Proc_Fortran_Kernal.WaitForExit(20000))
+                Gui.Pump(300)
+                Assert.False(Main.ToolStripButton_Solve.Enabled)
+                Assert.False(Main.ToolStripButton_Stop.Enabled)
             End Sub)
     End Sub
 

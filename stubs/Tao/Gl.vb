@@ -5,6 +5,7 @@ Namespace Tao.OpenGl
         Public Const GL_COLOR_BUFFER_BIT As Integer = &H4000
         Public Const GL_DEPTH_BUFFER_BIT As Integer = &H100
         Public Const GL_LINES As Integer = &H1
+        Public Const GL_POINTS As Integer = &H0
         Public Const GL_MODELVIEW As Integer = &H1700
         Public Const GL_PROJECTION As Integer = &H1701
 
