@@ -9,7 +9,7 @@ Public Class Analysis_Settings
 
     End Sub
 
-    Private Sub RadioButton3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton_Dimension3.CheckedChanged
+    Private Sub RadioButton_Dimension3_CheckedChanged(sender As System.Object, e As System.EventArgs) Handles RadioButton_Dimension3.CheckedChanged
 
     End Sub
 
@@ -29,11 +29,11 @@ Public Class Analysis_Settings
         Me.Close()
     End Sub
 
-    Private Sub TextBox4_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Basic_Filename.TextChanged
+    Private Sub TextBox_Basic_Filename_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Basic_Filename.TextChanged
 
     End Sub
 
-    Private Sub TextBox3_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Basic_Word_Directory.TextChanged
+    Private Sub TextBox_Basic_Word_Directory_TextChanged(sender As System.Object, e As System.EventArgs) Handles TextBox_Basic_Word_Directory.TextChanged
 
     End Sub
 

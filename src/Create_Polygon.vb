@@ -216,7 +216,7 @@ Public Class Create_Polygon
 
     End Sub
 
-    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vertex1_TextBox.TextChanged
+    Private Sub Vertex1_TextBox_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Vertex1_TextBox.TextChanged
 
     End Sub
 

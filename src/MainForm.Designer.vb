@@ -14,7 +14,7 @@ Partial Class MainForm
     Friend WithEvents ToolStripSplitButton_Contour As System.Windows.Forms.ToolStripSplitButton
     Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ToolStripDropDownButton_Open As System.Windows.Forms.ToolStripDropDownButton
-    Friend WithEvents OpenMianControlFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents OpenMainControlFileToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents Create_New_Project_ToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ExitToolStripMenuItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator

@@ -10,7 +10,7 @@ Partial Class MainForm
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(MainForm))
         Me.ToolStrip1 = New System.Windows.Forms.ToolStrip()
         Me.ToolStripDropDownButton_Open = New System.Windows.Forms.ToolStripDropDownButton()
-        Me.OpenMianControlFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.OpenMainControlFileToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.Create_New_Project_ToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ClearAllToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ExitToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -159,19 +159,19 @@ Partial Class MainForm
         'ToolStripDropDownButton_Open
         '
         Me.ToolStripDropDownButton_Open.DisplayStyle = System.Windows.Forms.ToolStripItemDisplayStyle.Image
-        Me.ToolStripDropDownButton_Open.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMianControlFileToolStripMenuItem, Me.Create_New_Project_ToolStripMenuItem, Me.OpenResultToolStripMenuItem, Me.ClearAllToolStripMenuItem, Me.ExitToolStripMenuItem})
+        Me.ToolStripDropDownButton_Open.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.OpenMainControlFileToolStripMenuItem, Me.Create_New_Project_ToolStripMenuItem, Me.OpenResultToolStripMenuItem, Me.ClearAllToolStripMenuItem, Me.ExitToolStripMenuItem})
         Me.ToolStripDropDownButton_Open.Image = CType(resources.GetObject("ToolStripDropDownButton_Open.Image"), System.Drawing.Image)
         Me.ToolStripDropDownButton_Open.ImageTransparentColor = System.Drawing.Color.Magenta
         Me.ToolStripDropDownButton_Open.Name = "ToolStripDropDownButton_Open"
         Me.ToolStripDropDownButton_Open.Size = New System.Drawing.Size(33, 24)
         Me.ToolStripDropDownButton_Open.Text = "Open file"
         '
-        'OpenMianControlFileToolStripMenuItem
+        'OpenMainControlFileToolStripMenuItem
         '
-        Me.OpenMianControlFileToolStripMenuItem.Image = CType(resources.GetObject("OpenMianControlFileToolStripMenuItem.Image"), System.Drawing.Image)
-        Me.OpenMianControlFileToolStripMenuItem.Name = "OpenMianControlFileToolStripMenuItem"
-        Me.OpenMianControlFileToolStripMenuItem.Size = New System.Drawing.Size(251, 26)
-        Me.OpenMianControlFileToolStripMenuItem.Text = "Open existing keywords file"
+        Me.OpenMainControlFileToolStripMenuItem.Image = CType(resources.GetObject("OpenMainControlFileToolStripMenuItem.Image"), System.Drawing.Image)
+        Me.OpenMainControlFileToolStripMenuItem.Name = "OpenMainControlFileToolStripMenuItem"
+        Me.OpenMainControlFileToolStripMenuItem.Size = New System.Drawing.Size(251, 26)
+        Me.OpenMainControlFileToolStripMenuItem.Text = "Open existing keywords file"
         '
         'Create_New_Project_ToolStripMenuItem
         '

@@ -14,7 +14,7 @@ Partial Public Class MainForm
     ''' Resets every progress flag and status indicator and disables the whole toolbar before a new
     ''' project starts. Only analysis settings, Clear All and Open Result stay reachable afterwards.
     ''' </summary>
-    Private Sub OpenResultsFileToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Create_New_Project_ToolStripMenuItem.Click
+    Private Sub Create_New_Project_ToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Create_New_Project_ToolStripMenuItem.Click
         Key_New_Project = 0 ' NO create new proj
         Key_New_Project_Model = 0
         Key_New_Project_Mesh = 0
@@ -71,7 +71,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub ToolStripDropDownButton4_Click(sender As Object, e As EventArgs) Handles ToolStripDropDownButton_Analysis_Settings.Click
+    Private Sub ToolStripDropDownButton_Analysis_Settings_Click(sender As Object, e As EventArgs) Handles ToolStripDropDownButton_Analysis_Settings.Click
 
     End Sub
 
@@ -242,7 +242,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub GroupBox1_Enter(sender As Object, e As EventArgs) Handles GroupBox_Main.Enter
+    Private Sub GroupBox_Main_Enter(sender As Object, e As EventArgs) Handles GroupBox_Main.Enter
 
     End Sub
 
@@ -254,7 +254,7 @@ Partial Public Class MainForm
 
     End Sub
 
-    Private Sub TextBox_Main_TextChanged_1(sender As Object, e As EventArgs) Handles TextBox_Main.TextChanged
+    Private Sub TextBox_Main_TextChanged(sender As Object, e As EventArgs) Handles TextBox_Main.TextChanged
         ' A SelectionStart past the end is clamped to the text length, which puts the caret after
         ' the last line. Every log message reassigns the whole Text, so this runs after each
         ' message and keeps the newest line in view.
@@ -412,7 +412,7 @@ Partial Public Class MainForm
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Plot done."
     End Sub
 
-    Private Sub BoundaryConditionSettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Fix_point_x_SettingToolStripMenuItem.Click
+    Private Sub Fix_point_x_SettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Fix_point_x_SettingToolStripMenuItem.Click
         Boundary_and_Force_Fix_Point_x_Freedom.Show()
         ' These flags are set as soon as the dialog is shown. Show is non-modal and returns at
         ' once, so the flags count as set even if the user closes the dialog without entering
@@ -422,7 +422,7 @@ Partial Public Class MainForm
         Key_New_Project_Boundary = 1
     End Sub
 
-    Private Sub ApplyForceToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Fix_point_y_SettingToolStripMenuItem.Click
+    Private Sub Fix_point_y_SettingToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles Fix_point_y_SettingToolStripMenuItem.Click
         Boundary_and_Force_Fix_Point_y_Freedom.Show()
         Key_New_Project = 1
         Key_New_Project_Model = 1
@@ -484,7 +484,7 @@ Partial Public Class MainForm
         Key_New_Project_Force = 1
     End Sub
 
-    Private Sub OpenMianControlFileToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles OpenMianControlFileToolStripMenuItem.Click
+    Private Sub OpenMainControlFileToolStripMenuItem_Click_1(sender As Object, e As EventArgs) Handles OpenMainControlFileToolStripMenuItem.Click
 
     End Sub
 

@@ -14,7 +14,7 @@ Partial Public Class MainForm
     End Sub
 
 
-    Private Sub DisplacementContourInXDirectionToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles Dis_Contour_y_ToolStripMenuItem.Click
+    Private Sub Dis_Contour_y_ToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles Dis_Contour_y_ToolStripMenuItem.Click
         ' Code 2 selects the y-direction displacement contour.
         Key_to_Plot_Node_Contour = 2
         Data_Full_File_name = Trim(Work_Directory) & "\" & Trim(Filename)
@@ -181,12 +181,12 @@ Partial Public Class MainForm
     End Sub
 #End Region
 
-    Private Sub ToolStripButton1_Click_1(sender As System.Object, e As System.EventArgs) Handles ToolStripButton_Setting.Click
+    Private Sub ToolStripButton_Setting_Click(sender As System.Object, e As System.EventArgs) Handles ToolStripButton_Setting.Click
         Settings.Show()
         TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Setting dialog opened."
     End Sub
 
-    Private Sub OpenMianControlFileToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenMianControlFileToolStripMenuItem.Click
+    Private Sub OpenMainControlFileToolStripMenuItem_Click(sender As System.Object, e As System.EventArgs) Handles OpenMainControlFileToolStripMenuItem.Click
         Dim ofd As New OpenFileDialog
 
         ' The flag is cleared before the dialog, so cancelling also leaves it at 0. It becomes 1

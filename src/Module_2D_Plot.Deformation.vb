@@ -30,7 +30,7 @@ Partial Module Module_2D_Plot
         Dim DD As Integer
         Dim N_N As Integer
         Dim DIS_x As Double, DIS_y As Double
-        Dim i As Integer, j As Integer 'Used in circulations.
+        Dim j As Integer 'Used in circulations.
         Dim Temp1_Crack As System.Drawing.PointF
         Dim X_Coord_Hole As Object, Y_Coord_Hole As Object, R_Hole As Object
         Dim Num_Seg_Cirl As Integer

@@ -116,8 +116,6 @@ Partial Module Module_2D_Plot
         Dim i_DOF As Integer 'Counter of enriched DOF for every node
         Dim ELE_X As Object
         Dim ELE_Y As Object
-        Dim Coun_1 As Integer
-        Dim Coun_2 As Integer
         If Plot_Enriched_Node = 1 Then
             For i_Enriched_Node = 1 To Num_Node
                 ' Each node has up to 100 columns in all three enrichment arrays, and every column
@@ -344,7 +342,6 @@ Partial Module Module_2D_Plot
         '画作用力
         If Max_abs_Force > 0.0 And Plot_Force = 1 Then
             Dim L_Temp_1 As Double '箭头的长度
-            Dim L_Temp_2 As Double
             Dim L_Temp_3 As Double  '三角形边长
             Dim Fox, Foy As Double
             Dim Fnx, Fny As Double

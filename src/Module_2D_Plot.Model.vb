@@ -7,7 +7,6 @@ Imports System.Windows.Forms
 Imports OpenTK
 Imports OpenTK.Graphics
 Imports OpenTK.Graphics.OpenGL
-Imports OpenTK.Graphics.GL
 Partial Module Module_2D_Plot
 
     '-------------------------Draw_Model---------------------------
@@ -119,7 +118,6 @@ Partial Module Module_2D_Plot
         Gra.DrawPolygon(Pen_Black_1, List_Polygon_Draw.ToArray()) '之前忘记重新画线，现更正。
         '绘制多边形的顶点
         Dim MyPointF As PointF
-        Dim NewPoint As Point
         '模型轮廓
         For i = 1 To num_Model_Polygon_Vertex
             SomePoint.X = Polygon_Currx(i)
@@ -144,7 +142,6 @@ Partial Module Module_2D_Plot
         '绘制约束线和点的符号--------------------------------------------------
         '*********************************************************************
         Dim SomePoint_m As New Point
-        Dim Point_1 As Point, Point_2 As Point
 
         '写直线段的标号
         For i = 1 To num_Model_Polygon_Vertex
@@ -343,7 +340,7 @@ Partial Module Module_2D_Plot
                 Vertex_Pos.X = Polygon_Currx(i)
                 Vertex_Pos.Y = Polygon_Curry(i)
 
-                Dim xx As Integer, yy As Integer, L1 As Integer
+                Dim L1 As Integer
                 '设置箭头长度
                 L1 = 30 * Zoom_Sign
                 '设置箭头三角形腰长
@@ -357,11 +354,6 @@ Partial Module Module_2D_Plot
                 ' always lands on the vertex.
                 Point1_x = L1 * Math.Sign(Model_Polygon_Vertex_Boundary_Point_Force_x(i))
                 Point1_y = 0
-
-                Dim Point2_x As Integer
-                Dim Point2_y As Integer
-                Dim Point3_x As Integer
-                Dim Point3_y As Integer
 
                 Point2.X = Vertex_Pos.X - Point1_x
                 Point2.Y = Vertex_Pos.Y + Point1_y
@@ -401,7 +393,7 @@ Partial Module Module_2D_Plot
                 Vertex_Pos.X = Polygon_Currx(i)
                 Vertex_Pos.Y = Polygon_Curry(i)
 
-                Dim xx As Integer, yy As Integer, L1 As Integer
+                Dim L1 As Integer
                 '设置箭头长度
                 L1 = 30 * Zoom_Sign
                 '设置箭头三角形腰长
@@ -412,11 +404,6 @@ Partial Module Module_2D_Plot
                 Dim Point1_y As Integer
                 Point1_x = 0
                 Point1_y = L1 * Math.Sign(Model_Polygon_Vertex_Boundary_Point_Force_y(i))
-
-                Dim Point2_x As Integer
-                Dim Point2_y As Integer
-                Dim Point3_x As Integer
-                Dim Point3_y As Integer
 
                 Point2.X = Vertex_Pos.X - Point1_x
                 ' A positive y force puts the tail below the vertex on screen, so the arrow points
@@ -454,11 +441,8 @@ Partial Module Module_2D_Plot
             ' Only the presence of pressure is shown, not its sign or size: an 8 × 8 pixel red
             ' square outline at each of the NNN points along the edge.
             If (Math.Abs(Model_Polygon_Vertex_Boundary_Pressure(i)) > 0.0000000001) Then '存在均布压力
-                Dim x3 As Integer, y3 As Integer
 
                 Dim NNN As Integer
-                Dim Point_1_x As Integer, Point_1_y As Integer
-                Dim Point_2_x As Integer, Point_2_y As Integer
                 Dim Point_3_x As Integer, Point_3_y As Integer
                 NNN = 5
                 If (i <> num_Model_Polygon_Vertex) Then

@@ -1,6 +1,6 @@
 Partial Module Module_2D_Plot
     Public Wind_Edge_Dis = 1
-    '定义窗体类型（在Mian Form Load中定义）
+    '定义窗体类型（在Main Form Load中定义）
     Public Wind_Object As Integer
     Public Wind_Width As Integer
     Public Wind_Hight As Integer

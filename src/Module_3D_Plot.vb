@@ -204,7 +204,7 @@ Module Module_3D_Plot
     ''' The push and pop stop this routine's scaling from reaching the caller's matrix. Inside the
     ''' loop the scale compounds, so the nth character is scaled by sSize to the power n.
     ''' </summary>
-    Function glPrint3D(ByVal sStr As String, _
+    Sub glPrint3D(ByVal sStr As String, _
                             ByVal sSize As Double, _
                             ByVal extru As Double)
         Dim i As Integer
@@ -218,7 +218,7 @@ Module Module_3D_Plot
             Gl.glDeleteLists(iTmp, 1)
         Next i
         Gl.glPopMatrix()
-    End Function
+    End Sub
 
     ''' <summary>
     ''' This is the same setup as OpenGL_Replot without drawing the axes.

@@ -339,12 +339,12 @@ Module Module_Public
             Dim di As New IO.DirectoryInfo(Work_Directory)
             Dim aryFi As IO.FileInfo() = di.GetFiles()
             Dim fi As IO.FileInfo
-            Dim Current_FileNanme As String
+            Dim Current_FileName As String
             Dim Key_Extension_Name As String
             Dim List_Key As String
             Dim myarray() As String
             For Each fi In aryFi
-                Current_FileNanme = Work_Directory + "\" + fi.Name
+                Current_FileName = Work_Directory + "\" + fi.Name
                 ' This is the extension without its dot, cut to at most five characters. ".focx"
                 ' gives "focx" and is kept, while ".disn_3" gives "disn_" and is deleted. A file
                 ' with no extension gives "" and is deleted too.
@@ -357,7 +357,7 @@ Module Module_Public
                 Else
                     ' A file that cannot be deleted makes DeleteFile throw. That ends the loop and
                     ' leaves the remaining files in place.
-                    My.Computer.FileSystem.DeleteFile(Current_FileNanme)
+                    My.Computer.FileSystem.DeleteFile(Current_FileName)
                 End If
             Next
         End If

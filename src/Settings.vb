@@ -44,7 +44,7 @@ Public Class Settings
 
     End Sub
 
-    Private Sub Label2_Click(sender As Object, e As EventArgs) Handles Label_Plot_Setting.Click
+    Private Sub Label_Plot_Setting_Click(sender As Object, e As EventArgs) Handles Label_Plot_Setting.Click
 
     End Sub
 
@@ -59,7 +59,7 @@ Public Class Settings
 
     End Sub
 
-    Private Sub GroupBox1_Enter(sender As Object, e As EventArgs) Handles GroupBox_Setting_of_Plot.Enter
+    Private Sub GroupBox_Setting_of_Plot_Enter(sender As Object, e As EventArgs) Handles GroupBox_Setting_of_Plot.Enter
 
     End Sub
 
@@ -220,7 +220,7 @@ Public Class Settings
 
     End Sub
 
-    Private Sub RadioButton1_CheckedChanged_3(sender As Object, e As EventArgs) Handles RadioButton_Backcolor_4.CheckedChanged
+    Private Sub RadioButton_Backcolor_4_CheckedChanged(sender As Object, e As EventArgs) Handles RadioButton_Backcolor_4.CheckedChanged
 
     End Sub
 End Class
