@@ -119,19 +119,19 @@ Partial Public Class MainForm
 
 
         ' Only codes 1 to 4 change the colours; any other value keeps the designer defaults.
-        If (BackGround_Clor = 1) Then
+        If (BackGround_Clor = cls_Color.White) Then
             PictureBox1.BackColor = Color.White
             TextBox_Main.BackColor = Color.White
             Color_BackGround = Color.White
-        ElseIf (BackGround_Clor = 2) Then
+        ElseIf (BackGround_Clor = cls_Color.Black) Then
             PictureBox1.BackColor = Color.Black
             TextBox_Main.BackColor = Color.Black
             Color_BackGround = Color.Black
-        ElseIf (BackGround_Clor = 3) Then
+        ElseIf (BackGround_Clor = cls_Color.Gray) Then
             PictureBox1.BackColor = Color_Light_Gray
             TextBox_Main.BackColor = Color_Light_Gray
             Color_BackGround = Color_Light_Gray
-        ElseIf (BackGround_Clor = 4) Then
+        ElseIf (BackGround_Clor = cls_Color.Light_Blue) Then
             PictureBox1.BackColor = Color_Light_Blue
             TextBox_Main.BackColor = Color_Light_Blue
             Color_BackGround = Color_Light_Blue

@@ -88,7 +88,7 @@ Partial Module Module_2D_Plot
 
         ' Legend: ten boxes from the highest value at the top to the lowest at the bottom.
         Dim Brush_Text As SolidBrush = Brush_Black
-        If BackGround_Clor = 2 Then Brush_Text = Brush_White
+        If BackGround_Clor = cls_Color.Black Then Brush_Text = Brush_White
         For k = 0 To 9
             Dim Value_k As Double = Value_Max - (Value_Max - Value_Min) * k / 9
             Using Brush_Box As New SolidBrush(Contour_Color(Value_k, Value_Min, Value_Max, Color_Low, Color_High))

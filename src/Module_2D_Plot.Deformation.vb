@@ -208,12 +208,12 @@ Partial Module Module_2D_Plot
                 Node3.Y = DispY_Curry(N_N) - 0.5 * a
                 Points_Pictbox = New System.Drawing.Point() {Node1, Node2, Node3}
                 ' Only background codes 1 to 4 draw supports; any other code draws none.
-                If BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4 Then
+                If BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue Then
                     Gra.DrawPolygon(Pen_Black_1, Points_Pictbox)
                     ' This line runs from the node to the middle of the base, so its length is
                     ' a*sqrt(3)/2.
                     Gra.DrawLine(Pen_Black_1, Node1.X, Node1.Y, CInt(Node1.X - a * 1.7320508075688772 * 0.5), Node1.Y)
-                ElseIf BackGround_Clor = 2 Then
+                ElseIf BackGround_Clor = cls_Color.Black Then
                     Gra.DrawPolygon(Pen_Orange_1, Points_Pictbox)
                     Gra.DrawLine(Pen_Orange_1, Node1.X, Node1.Y, CInt(Node1.X - a * 1.7320508075688772 * 0.5), Node1.Y)
                 End If
@@ -230,10 +230,10 @@ Partial Module Module_2D_Plot
                 Node3.X = DispX_Currx(N_N) + 0.5 * a
                 Node3.Y = DispY_Curry(N_N) + 0.8660254037844386 * a
                 Points_Pictbox = New System.Drawing.Point() {Node1, Node2, Node3}
-                If BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4 Then
+                If BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue Then
                     Gra.DrawPolygon(Pen_Black_1, Points_Pictbox)
                     Gra.DrawLine(Pen_Black_1, Node1.X, Node1.Y, Node1.X, CInt(Node1.Y + a * 1.7320508075688772 * 0.5))
-                ElseIf BackGround_Clor = 2 Then
+                ElseIf BackGround_Clor = cls_Color.Black Then
                     Gra.DrawPolygon(Pen_Orange_1, Points_Pictbox)
                     Gra.DrawLine(Pen_Orange_1, Node1.X, Node1.Y, Node1.X, CInt(Node1.Y + a * 1.7320508075688772 * 0.5))
                 End If

@@ -272,9 +272,9 @@ Partial Module Module_2D_Plot
                 Bou_Peint(1) = Point_Bot_Left
                 Bou_Peint(2) = Point_Bot_Right
                 '---------------------------------------------------------------------------------------
-                If BackGround_Clor = 1 Or
-                    BackGround_Clor = 3 Or
-                    BackGround_Clor = 4 Then
+                If BackGround_Clor = cls_Color.White Or
+                    BackGround_Clor = cls_Color.Gray Or
+                    BackGround_Clor = cls_Color.Light_Blue Then
                     Gra.DrawPolygon(Pen_Black_1, Bou_Peint)
                     ' This horizontal stroke runs leftward from the node for the triangle's height
                     ' and marks the fixed x direction.
@@ -284,7 +284,7 @@ Partial Module Module_2D_Plot
                                  CInt(Point_Top_Left.X - L_Temp * Sin(PI * 60 / 180)),
                                  Point_Top_Left.Y)
                     '---------------------------------------------------------------------------------------
-                ElseIf BackGround_Clor = 2 Then
+                ElseIf BackGround_Clor = cls_Color.Black Then
                     Gra.DrawPolygon(Pen_Orange_1, Bou_Peint)
                     Gra.DrawLine(Pen_Orange_1,
                                  Point_Top_Left.X,
@@ -317,9 +317,9 @@ Partial Module Module_2D_Plot
                 Bou_Peint(1) = Point_Bot_Left
                 Bou_Peint(2) = Point_Bot_Right
 
-                If BackGround_Clor = 1 Or
-                    BackGround_Clor = 3 Or
-                    BackGround_Clor = 4 Then
+                If BackGround_Clor = cls_Color.White Or
+                    BackGround_Clor = cls_Color.Gray Or
+                    BackGround_Clor = cls_Color.Light_Blue Then
 
                     Gra.DrawPolygon(Pen_Black_1, Bou_Peint)
                     Gra.DrawLine(Pen_Black_1,
@@ -327,7 +327,7 @@ Partial Module Module_2D_Plot
                                  Point_Top_Left.Y,
                                  Point_Top_Left.X,
                                  CInt(Point_Top_Left.Y + L_Temp * Sin(PI * 60 / 180)))
-                ElseIf BackGround_Clor = 2 Then
+                ElseIf BackGround_Clor = cls_Color.Black Then
                     Gra.DrawPolygon(Pen_Orange_1, Bou_Peint)
                     Gra.DrawLine(Pen_Orange_1,
                                  Point_Top_Left.X,

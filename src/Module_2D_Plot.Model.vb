@@ -127,12 +127,12 @@ Partial Module Module_2D_Plot
 
             ' Backgrounds 1, 3 and 4 use dark ink and background 2 uses light ink. Any other value
             ' draws no markers or labels here.
-            If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+            If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                 Gra.FillEllipse(Brushes.Black, SomePoint.X - 4, SomePoint.Y - 4, 8, 8)
                 ' Str puts a leading space before a non-negative number, so the label has two
                 ' spaces before the index.
                 Gra.DrawString("Vertex " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
-            ElseIf (BackGround_Clor = 2) Then
+            ElseIf (BackGround_Clor = cls_Color.Black) Then
                 Gra.FillEllipse(Brushes.White, SomePoint.X - 4, SomePoint.Y - 4, 8, 8)
                 Gra.DrawString("Vertex " & Str(i), Frong_Song_10, Brush_White, MyPointF)
             End If
@@ -157,9 +157,9 @@ Partial Module Module_2D_Plot
             MainForm.PictureBox1.Image = Bmp
             MyPointF = New PointF(SomePoint.X + 10, SomePoint.Y + 5)
 
-            If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+            If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                 Gra.DrawString("Line " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
-            ElseIf (BackGround_Clor = 2) Then
+            ElseIf (BackGround_Clor = cls_Color.Black) Then
                 Gra.DrawString("Line " & Str(i), Frong_Song_10, Brush_White, MyPointF)
             End If
         Next
@@ -193,13 +193,13 @@ Partial Module Module_2D_Plot
 
                 MainForm.PictureBox1.Image = Bmp
 
-                If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+                If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                     Gra.DrawPolygon(Pen_Black_1, points)
 
                     ' This stem runs from the apex to the midpoint of the base.
                     Gra.DrawLine(Pen_Black_1, Point1.X, Point1.Y, CInt(Point1.X - Bian_Sign * Math.Sqrt(3) / 2), Point1.Y)
 
-                ElseIf (BackGround_Clor = 2) Then
+                ElseIf (BackGround_Clor = cls_Color.Black) Then
                     Gra.DrawPolygon(Pen_Orange_1, points)
 
                     Gra.DrawLine(Pen_Orange_1, Point1.X, Point1.Y, CInt(Point1.X - Bian_Sign * Math.Sqrt(3) / 2), Point1.Y)
@@ -224,12 +224,12 @@ Partial Module Module_2D_Plot
                 Point3.X = Vertex_Pos.X + 0.5 * Bian_Sign
                 Point3.Y = Vertex_Pos.Y + 0.8660254037844386 * Bian_Sign
                 Dim points() As Point = {Point1, Point2, Point3}
-                If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+                If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                     Gra.DrawPolygon(Pen_Black_1, points)
 
                     Gra.DrawLine(Pen_Black_1, Point1.X, Point1.Y, Point1.X, CInt(Point1.Y + Bian_Sign * Math.Sqrt(3) / 2))
 
-                ElseIf (BackGround_Clor = 2) Then
+                ElseIf (BackGround_Clor = cls_Color.Black) Then
                     Gra.DrawPolygon(Pen_Orange_1, points)
 
                     Gra.DrawLine(Pen_Orange_1, Point1.X, Point1.Y, Point1.X, CInt(Point1.Y + Bian_Sign * Math.Sqrt(3) / 2))
@@ -273,12 +273,12 @@ Partial Module Module_2D_Plot
                     Point3.Y = Vertex_Pos.Y - 0.5 * Bian_Sign
                     Dim points() As Point = {Point1, Point2, Point3}
                     MainForm.PictureBox1.Image = Bmp
-                    If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+                    If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                         Gra.DrawPolygon(Pen_Black_1, points)
 
                         Gra.DrawLine(Pen_Black_1, Point1.X, Point1.Y, CInt(Point1.X - Bian_Sign * Math.Sqrt(3) / 2), Point1.Y)
 
-                    ElseIf (BackGround_Clor = 2) Then
+                    ElseIf (BackGround_Clor = cls_Color.Black) Then
                         Gra.DrawPolygon(Pen_Orange_1, points)
 
                         Gra.DrawLine(Pen_Orange_1, Point1.X, Point1.Y, CInt(Point1.X - Bian_Sign * Math.Sqrt(3) / 2), Point1.Y)
@@ -318,12 +318,12 @@ Partial Module Module_2D_Plot
                     Point3.X = Vertex_Pos.X + 0.5 * Bian_Sign
                     Point3.Y = Vertex_Pos.Y + 0.8660254037844386 * Bian_Sign
                     Dim points() As Point = {Point1, Point2, Point3}
-                    If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+                    If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                         Gra.DrawPolygon(Pen_Black_1, points)
 
                         Gra.DrawLine(Pen_Black_1, Point1.X, Point1.Y, Point1.X, CInt(Point1.Y + Bian_Sign * Math.Sqrt(3) / 2))
 
-                    ElseIf (BackGround_Clor = 2) Then
+                    ElseIf (BackGround_Clor = cls_Color.Black) Then
                         Gra.DrawPolygon(Pen_Orange_1, points)
 
                         Gra.DrawLine(Pen_Orange_1, Point1.X, Point1.Y, Point1.X, CInt(Point1.Y + Bian_Sign * Math.Sqrt(3) / 2))
@@ -511,7 +511,7 @@ Partial Module Module_2D_Plot
                 x2_now = x_after_yasuo(i, j + 1)
                 y2_now = y_after_yasuo(i, j + 1)
                 '换成点对实际几何显示如下
-                If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+                If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                     Gra.DrawLine(Pen_Black_2, x1_now, y1_now, x2_now, y2_now)
                     Gra.FillEllipse(Brushes.Black, x1_now - 3, y1_now - 3, 3 * 2, 3 * 2)
                     Gra.FillEllipse(Brushes.Black, x2_now - 3, y2_now - 3, 3 * 2, 3 * 2)
@@ -520,7 +520,7 @@ Partial Module Module_2D_Plot
                         MyPointF = New PointF(x2_now + 10, y2_now + 5)
                         Gra.DrawString("Crack " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
                     End If
-                ElseIf (BackGround_Clor = 2) Then
+                ElseIf (BackGround_Clor = cls_Color.Black) Then
                     Gra.DrawLine(Pen_White_2, x1_now, y1_now, x2_now, y2_now)
                     Gra.FillEllipse(Brushes.White, x1_now - 3, y1_now - 3, 3 * 2, 3 * 2)
                     Gra.FillEllipse(Brushes.White, x2_now - 3, y2_now - 3, 3 * 2, 3 * 2)
@@ -570,11 +570,11 @@ Partial Module Module_2D_Plot
             y1 = y_after_YASUO_Void(i)
             ' Holes are filled with a background-contrasting colour over the already filled
             ' polygon. Cracks drawn earlier and lying under a hole are covered by it.
-            If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+            If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                 Gra.FillEllipse(Brushes.White, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 MyPointF = New PointF(x1 + 10, y1 + 5)
                 Gra.DrawString("Void " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
-            ElseIf (BackGround_Clor = 2) Then
+            ElseIf (BackGround_Clor = cls_Color.Black) Then
                 Gra.FillEllipse(Brushes.Black, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 MyPointF = New PointF(x1 + 10, y1 + 5)
                 Gra.DrawString("Void " & Str(i), Frong_Song_10, Brush_White, MyPointF)
@@ -611,7 +611,7 @@ Partial Module Module_2D_Plot
             ' Column 4 picks the fill colour for types 1 to 6. Any other type gets only its label,
             ' with no disc.
             Dim LLL As Integer = Model_Initial_Inclusion(i, 4)
-            If (BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4) Then
+            If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                 If (LLL = 1) Then Gra.FillEllipse(Brushes.LightCoral, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 If (LLL = 2) Then Gra.FillEllipse(Brushes.DarkGreen, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 If (LLL = 3) Then Gra.FillEllipse(Brushes.DodgerBlue, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
@@ -620,7 +620,7 @@ Partial Module Module_2D_Plot
                 If (LLL = 6) Then Gra.FillEllipse(Brushes.LightSalmon, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 MyPointF = New PointF(x1 + 10, y1 + 5)
                 Gra.DrawString("Inclusion " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
-            ElseIf (BackGround_Clor = 2) Then
+            ElseIf (BackGround_Clor = cls_Color.Black) Then
                 If (LLL = 1) Then Gra.FillEllipse(Brushes.LightCoral, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 If (LLL = 2) Then Gra.FillEllipse(Brushes.DarkGreen, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 If (LLL = 3) Then Gra.FillEllipse(Brushes.DodgerBlue, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)

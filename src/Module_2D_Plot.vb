@@ -58,12 +58,12 @@ Partial Module Module_2D_Plot
         Dim start_point2 As New System.Drawing.PointF(Wind_Width - 190, 30)
         Dim start_point3 As New System.Drawing.PointF(Wind_Width - 190, 50)
         ' Only values 1, 3 and 4 get black text and 2 gets white; any other value draws no text.
-        If BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4 Then
+        If BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue Then
 
             Gra.DrawString(kernal_Version, Frong_Song_9, Brush_Black, start_point1)
             Gra.DrawString(fortran_Version, Frong_Song_9, Brush_Black, start_point2)
             Gra.DrawString(action_area, Frong_Song_9, Brush_Black, start_point3)
-        ElseIf BackGround_Clor = 2 Then
+        ElseIf BackGround_Clor = cls_Color.Black Then
             Gra.DrawString(kernal_Version, Frong_Song_9, Brush_White, start_point1)
             Gra.DrawString(fortran_Version, Frong_Song_9, Brush_White, start_point2)
             Gra.DrawString(action_area, Frong_Song_9, Brush_White, start_point3)
@@ -78,10 +78,10 @@ Partial Module Module_2D_Plot
 
         ' Same colour rule as the version text: values outside 1 to 4 leave the labels undrawn,
         ' but the axis lines below are still drawn.
-        If BackGround_Clor = 1 Or BackGround_Clor = 3 Or BackGround_Clor = 4 Then
+        If BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue Then
             Gra.DrawString(x_area, Frong_Song_10, Brush_Black, start_point1)
             Gra.DrawString(y_area, Frong_Song_10, Brush_Black, start_point2)
-        ElseIf BackGround_Clor = 2 Then
+        ElseIf BackGround_Clor = cls_Color.Black Then
             Gra.DrawString(x_area, Frong_Song_10, Brush_White, start_point1)
             Gra.DrawString(y_area, Frong_Song_10, Brush_White, start_point2)
         End If

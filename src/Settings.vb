@@ -19,13 +19,13 @@ Public Class Settings
 
         ' Values outside 1 to 4 check no button. If the user then picks none, OK leaves
         ' BackGround_Clor unchanged. The same holds for Contour_Clor below.
-        If BackGround_Clor = 1 Then
+        If BackGround_Clor = cls_Color.White Then
             RadioButton_Backcolor_1.Checked = True
-        ElseIf BackGround_Clor = 2 Then
+        ElseIf BackGround_Clor = cls_Color.Black Then
             RadioButton_Backcolor_2.Checked = True
-        ElseIf BackGround_Clor = 3 Then
+        ElseIf BackGround_Clor = cls_Color.Gray Then
             RadioButton_Backcolor_3.Checked = True
-        ElseIf BackGround_Clor = 4 Then
+        ElseIf BackGround_Clor = cls_Color.Light_Blue Then
             RadioButton_Backcolor_4.Checked = True
         End If
 
@@ -89,13 +89,13 @@ Public Class Settings
         Plot_Crack_Line = CheckBox_Plot_Crack_Line.CheckState
         Plot_Undeformed_Model = CheckBox_Plot_Undeformed_Model.CheckState
         If RadioButton_Backcolor_1.Checked = True Then
-            BackGround_Clor = 1
+            BackGround_Clor = cls_Color.White
         ElseIf RadioButton_Backcolor_2.Checked = True Then
-            BackGround_Clor = 2
+            BackGround_Clor = cls_Color.Black
         ElseIf RadioButton_Backcolor_3.Checked = True Then
-            BackGround_Clor = 3
+            BackGround_Clor = cls_Color.Gray
         ElseIf RadioButton_Backcolor_4.Checked = True Then
-            BackGround_Clor = 4
+            BackGround_Clor = cls_Color.Light_Blue
         End If
         If RadioButton_ContourColor_1.Checked = True Then
             Contour_Clor = 1
@@ -154,19 +154,19 @@ Public Class Settings
 
         ' The background colour is set before the replot so the redraw uses it. Contour_Clor is
         ' only stored and saved here.
-        If BackGround_Clor = 1 Then
+        If BackGround_Clor = cls_Color.White Then
             MainForm.PictureBox1.BackColor = Color.White
             Color_BackGround = Color.White
             MainForm.TextBox_Main.BackColor = Color_BackGround
-        ElseIf BackGround_Clor = 2 Then
+        ElseIf BackGround_Clor = cls_Color.Black Then
             MainForm.PictureBox1.BackColor = Color.Black
             Color_BackGround = Color.Black
             MainForm.TextBox_Main.BackColor = Color_BackGround
-        ElseIf BackGround_Clor = 3 Then
+        ElseIf BackGround_Clor = cls_Color.Gray Then
             MainForm.PictureBox1.BackColor = Color_Light_Gray
             Color_BackGround = Color_Light_Gray
             MainForm.TextBox_Main.BackColor = Color_BackGround
-        ElseIf BackGround_Clor = 4 Then
+        ElseIf BackGround_Clor = cls_Color.Light_Blue Then
             MainForm.PictureBox1.BackColor = Color_Light_Blue
             Color_BackGround = Color_Light_Blue
             MainForm.TextBox_Main.BackColor = Color_BackGround
