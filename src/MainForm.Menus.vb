@@ -329,7 +329,7 @@ Partial Public Class MainForm
                 Throw ex
             End Try
         Else
-            Dim SS1 As DialogResult = MessageBox.Show("WARNING :: can not find python.exe in C:\Python27!", "PhiPsi WARNING", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
+            MessageBox.Show("WARNING :: can not find python.exe in C:\Python27!", "PhiPsi WARNING", MessageBoxButtons.OKCancel, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button3)
             TextBox_Main.Text = TextBox_Main.Text & vbCrLf & "Can not fild python.exe, maybe it has not been installed!"
         End If
     End Sub
@@ -438,7 +438,7 @@ Partial Public Class MainForm
 
     Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles Timer3.Tick
         '* Mouse position
-        Dim dwResult As Long = GetCursorPos(mousepos)
+        GetCursorPos(mousepos)
         ' GetCursorPos returns screen coordinates. Me.Left/Top are outer-window coordinates, while
         ' PictureBox1.Left/Top are relative to the client area. The result is therefore offset by
         ' the form's border and title bar height.

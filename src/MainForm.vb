@@ -284,7 +284,6 @@ Partial Public Class MainForm
         Dim Info As ProcessStartInfo = New ProcessStartInfo
         Info.FileName = Application.StartupPath + "\" + "PhiPsi_Win64.exe"
         Dim File_PhiPsi As String
-        Dim Key_File_Name_Len As Integer = Len(Name_Control_File)
         File_PhiPsi = """"
         ' The path is wrapped in double quotes so a path with spaces reaches the solver as one
         ' argument. For example, C:\My Runs\a.kpp becomes -i "C:\My Runs\a.kpp".

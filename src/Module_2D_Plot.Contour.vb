@@ -95,7 +95,7 @@ Partial Module Module_2D_Plot
                 Gra.FillRectangle(Brush_Box, Wind_Width - 190, 70 + 10 * k, 20, 10)
             End Using
             Gra.DrawRectangle(Pen_Black_1, Wind_Width - 190, 70 + 10 * k, 20, 10)
-            Gra.DrawString(Format(Value_k, "0.000E+00"), Frong_Song_8, Brush_Text, Wind_Width - 165, 69 + 10 * k)
+            Gra.DrawString(Format(Value_k, "0.000E+00"), Font_Song_8, Brush_Text, Wind_Width - 165, 69 + 10 * k)
         Next
 
         Call GUI_Window_PLOT_Info()

@@ -30,7 +30,6 @@ Partial Module Module_2D_Plot
         Dim DD As Integer
         Dim N_N As Integer
         Dim DIS_x As Double, DIS_y As Double
-        Dim j As Integer 'Used in circulations.
         Dim Temp1_Crack As System.Drawing.PointF
         Dim X_Coord_Hole As Object, Y_Coord_Hole As Object, R_Hole As Object
         Dim Num_Seg_Cirl As Integer
@@ -135,7 +134,7 @@ Partial Module Module_2D_Plot
                 ' The label sits at the average of the four screen corners.
                 Temp1_Crack.X = CInt((Node1.X + Node2.X + Node3.X + Node4.X) / 4)
                 Temp1_Crack.Y = CInt((Node1.Y + Node2.Y + Node3.Y + Node4.Y) / 4)
-                Gra.DrawString(E, Frong_Song_8, Brush_Black, Temp1_Crack) '显示单元编号
+                Gra.DrawString(E, Font_Song_8, Brush_Black, Temp1_Crack) '显示单元编号
             End If
         Next
 
@@ -514,7 +513,7 @@ Partial Module Module_2D_Plot
             For G = 1 To Num_Node
                 Node_Pos.X = DispX_Currx(G)
                 Node_Pos.Y = DispY_Curry(G)
-                Gra.DrawString(G, Frong_Song_8, Brush_Black, Node_Pos) '显示节点编号
+                Gra.DrawString(G, Font_Song_8, Brush_Black, Node_Pos) '显示节点编号
             Next
         End If
 

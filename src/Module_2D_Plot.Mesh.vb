@@ -245,7 +245,7 @@ Partial Module Module_2D_Plot
                              Point_Bot_Left.X + Point_Bot_Right.X) / 4) - 2
                 PointF_1.Y = CInt((Point_Top_Left.Y + Point_Top_Right.Y +
                             Point_Bot_Left.Y + Point_Bot_Right.Y) / 4) - 2
-                Gra.DrawString(J, Frong_Song_8, Brush_Black, PointF_1)
+                Gra.DrawString(J, Font_Song_8, Brush_Black, PointF_1)
             End If
         Next J
         '-------------------------------------------------------------------------------
@@ -417,7 +417,7 @@ Partial Module Module_2D_Plot
                 PointF_1.Y = G_Q_Y(I)
                 ' The label's top-left corner is on the node itself, so it sits below and right of
                 ' the node.
-                Gra.DrawString(I, Frong_Song_8, Brush_Black, PointF_1)
+                Gra.DrawString(I, Font_Song_8, Brush_Black, PointF_1)
             Next I
         End If
         '-------------------------------------------------------------------------------

@@ -131,17 +131,16 @@ Partial Module Module_2D_Plot
                 Gra.FillEllipse(Brushes.Black, SomePoint.X - 4, SomePoint.Y - 4, 8, 8)
                 ' Str puts a leading space before a non-negative number, so the label has two
                 ' spaces before the index.
-                Gra.DrawString("Vertex " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
+                Gra.DrawString("Vertex " & Str(i), Font_Song_10, Brush_Black, MyPointF)
             ElseIf (BackGround_Clor = cls_Color.Black) Then
                 Gra.FillEllipse(Brushes.White, SomePoint.X - 4, SomePoint.Y - 4, 8, 8)
-                Gra.DrawString("Vertex " & Str(i), Frong_Song_10, Brush_White, MyPointF)
+                Gra.DrawString("Vertex " & Str(i), Font_Song_10, Brush_White, MyPointF)
             End If
         Next
 
         '*********************************************************************
         '绘制约束线和点的符号--------------------------------------------------
         '*********************************************************************
-        Dim SomePoint_m As New Point
 
         '写直线段的标号
         For i = 1 To num_Model_Polygon_Vertex
@@ -158,9 +157,9 @@ Partial Module Module_2D_Plot
             MyPointF = New PointF(SomePoint.X + 10, SomePoint.Y + 5)
 
             If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
-                Gra.DrawString("Line " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
+                Gra.DrawString("Line " & Str(i), Font_Song_10, Brush_Black, MyPointF)
             ElseIf (BackGround_Clor = cls_Color.Black) Then
-                Gra.DrawString("Line " & Str(i), Frong_Song_10, Brush_White, MyPointF)
+                Gra.DrawString("Line " & Str(i), Font_Song_10, Brush_White, MyPointF)
             End If
         Next
 
@@ -518,7 +517,7 @@ Partial Module Module_2D_Plot
                     ' The label goes only at the last point of each crack.
                     If (j = Model_num_Points_of_initial_Crack(i) - 1) Then
                         MyPointF = New PointF(x2_now + 10, y2_now + 5)
-                        Gra.DrawString("Crack " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
+                        Gra.DrawString("Crack " & Str(i), Font_Song_10, Brush_Black, MyPointF)
                     End If
                 ElseIf (BackGround_Clor = cls_Color.Black) Then
                     Gra.DrawLine(Pen_White_2, x1_now, y1_now, x2_now, y2_now)
@@ -526,7 +525,7 @@ Partial Module Module_2D_Plot
                     Gra.FillEllipse(Brushes.White, x2_now - 3, y2_now - 3, 3 * 2, 3 * 2)
                     If (j = Model_num_Points_of_initial_Crack(i) - 1) Then
                         MyPointF = New PointF(x2_now + 10, y2_now + 5)
-                        Gra.DrawString("Crack " & Str(i), Frong_Song_10, Brush_White, MyPointF)
+                        Gra.DrawString("Crack " & Str(i), Font_Song_10, Brush_White, MyPointF)
                     End If
                 End If
             Next
@@ -557,15 +556,15 @@ Partial Module Module_2D_Plot
             ' out at 34 pixels.
             '按|XY坐标最大的进行,如X轴大于Y轴，则按X轴最大算，且按照原来单位圆的方法
             '否则按Y轴最大值算，但还是按原来单位圆的方法
-            ttt1 = Model_Initial_Void(i, 1) + Model_Initial_Void(i, 3)
-            vv = ttt1 - Origin_x
+            x_Edge = Model_Initial_Void(i, 1) + Model_Initial_Void(i, 3)
+            vv = x_Edge - Origin_x
             If delta_y >= delta_x Then
-                iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Hight) / delta_y + Wind_Width * Move_H_Sign
+                x_Edge_after_yasuo = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Hight) / delta_y + Wind_Width * Move_H_Sign
             ElseIf delta_y < delta_x Then
-                iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
+                x_Edge_after_yasuo = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
             End If
 
-            Length_Ning = iii1 - x_after_YASUO_Void(i)
+            Length_Ning = x_Edge_after_yasuo - x_after_YASUO_Void(i)
             x1 = x_after_YASUO_Void(i)
             y1 = y_after_YASUO_Void(i)
             ' Holes are filled with a background-contrasting colour over the already filled
@@ -573,11 +572,11 @@ Partial Module Module_2D_Plot
             If (BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue) Then
                 Gra.FillEllipse(Brushes.White, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 MyPointF = New PointF(x1 + 10, y1 + 5)
-                Gra.DrawString("Void " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
+                Gra.DrawString("Void " & Str(i), Font_Song_10, Brush_Black, MyPointF)
             ElseIf (BackGround_Clor = cls_Color.Black) Then
                 Gra.FillEllipse(Brushes.Black, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 MyPointF = New PointF(x1 + 10, y1 + 5)
-                Gra.DrawString("Void " & Str(i), Frong_Song_10, Brush_White, MyPointF)
+                Gra.DrawString("Void " & Str(i), Font_Song_10, Brush_White, MyPointF)
             End If
         Next
 
@@ -597,15 +596,15 @@ Partial Module Module_2D_Plot
                 x_after_YASUO_Inclusion(i) = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
                 y_after_YASUO_Inclusion(i) = Wind_Hight - (Wind_Hight / 2 + (ww * Zoom_Sign * Wind_Width) / delta_x + Wind_Hight * Move_V_Sign)
             End If
-            ttt1 = Model_Initial_Inclusion(i, 1) + Model_Initial_Inclusion(i, 3)
-            vv = ttt1 - Origin_x
+            x_Edge = Model_Initial_Inclusion(i, 1) + Model_Initial_Inclusion(i, 3)
+            vv = x_Edge - Origin_x
             If delta_y >= delta_x Then
-                iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Hight) / delta_y + Wind_Width * Move_H_Sign
+                x_Edge_after_yasuo = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Hight) / delta_y + Wind_Width * Move_H_Sign
             ElseIf delta_y < delta_x Then
-                iii1 = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
+                x_Edge_after_yasuo = Wind_Width / 2 + (vv * Zoom_Sign * Wind_Width) / delta_x + Wind_Width * Move_H_Sign
             End If
 
-            Length_Ning = iii1 - x_after_YASUO_Inclusion(i)
+            Length_Ning = x_Edge_after_yasuo - x_after_YASUO_Inclusion(i)
             x1 = x_after_YASUO_Inclusion(i)
             y1 = y_after_YASUO_Inclusion(i)
             ' Column 4 picks the fill colour for types 1 to 6. Any other type gets only its label,
@@ -619,7 +618,7 @@ Partial Module Module_2D_Plot
                 If (LLL = 5) Then Gra.FillEllipse(Brushes.IndianRed, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 If (LLL = 6) Then Gra.FillEllipse(Brushes.LightSalmon, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 MyPointF = New PointF(x1 + 10, y1 + 5)
-                Gra.DrawString("Inclusion " & Str(i), Frong_Song_10, Brush_Black, MyPointF)
+                Gra.DrawString("Inclusion " & Str(i), Font_Song_10, Brush_Black, MyPointF)
             ElseIf (BackGround_Clor = cls_Color.Black) Then
                 If (LLL = 1) Then Gra.FillEllipse(Brushes.LightCoral, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 If (LLL = 2) Then Gra.FillEllipse(Brushes.DarkGreen, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
@@ -628,7 +627,7 @@ Partial Module Module_2D_Plot
                 If (LLL = 5) Then Gra.FillEllipse(Brushes.IndianRed, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 If (LLL = 6) Then Gra.FillEllipse(Brushes.LightSalmon, x1 - Length_Ning, y1 - Length_Ning, 2 * Length_Ning, 2 * Length_Ning)
                 MyPointF = New PointF(x1 + 10, y1 + 5)
-                Gra.DrawString("Inclusion " & Str(i), Frong_Song_10, Brush_White, MyPointF)
+                Gra.DrawString("Inclusion " & Str(i), Font_Song_10, Brush_White, MyPointF)
             End If
         Next
 

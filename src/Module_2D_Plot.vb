@@ -19,7 +19,7 @@ Partial Module Module_2D_Plot
     Public Color_Light_Gray As System.Drawing.Color = Color.FromArgb(190, 190, 190)
     Public Color_Light_Blue As System.Drawing.Color = Color.FromArgb(240, 255, 255)
 
-    Private ttt1 As Double, iii1 As Double
+    Private x_Edge As Double, x_Edge_after_yasuo As Double
     Public Zoom As Integer, Move_H As Integer, Move_V As Integer
     '图片边框
     Public Bmp = New System.Drawing.Bitmap(1000, 600)
@@ -37,10 +37,10 @@ Partial Module Module_2D_Plot
            Pen_Blue_2 As New System.Drawing.Pen(Color.Blue, 2),
            Pen_cyan_1 As New System.Drawing.Pen(Color.Cyan, 1)
 
-    '定义Frong
-    Public Frong_Song_8 As New Font("宋体", "8", FontStyle.Regular, GraphicsUnit.Point)
-    Public Frong_Song_9 As New Font("宋体", "9", FontStyle.Regular, GraphicsUnit.Point)
-    Public Frong_Song_10 As New Font("宋体", "10", FontStyle.Regular, GraphicsUnit.Point)
+    '定义Font
+    Public Font_Song_8 As New Font("宋体", "8", FontStyle.Regular, GraphicsUnit.Point)
+    Public Font_Song_9 As New Font("宋体", "9", FontStyle.Regular, GraphicsUnit.Point)
+    Public Font_Song_10 As New Font("宋体", "10", FontStyle.Regular, GraphicsUnit.Point)
     '定义颜色
     Public Brush_White As New System.Drawing.SolidBrush(Color.White),
            Brush_Black As New System.Drawing.SolidBrush(Color.Black),
@@ -60,13 +60,13 @@ Partial Module Module_2D_Plot
         ' Only values 1, 3 and 4 get black text and 2 gets white; any other value draws no text.
         If BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue Then
 
-            Gra.DrawString(kernal_Version, Frong_Song_9, Brush_Black, start_point1)
-            Gra.DrawString(fortran_Version, Frong_Song_9, Brush_Black, start_point2)
-            Gra.DrawString(action_area, Frong_Song_9, Brush_Black, start_point3)
+            Gra.DrawString(kernal_Version, Font_Song_9, Brush_Black, start_point1)
+            Gra.DrawString(fortran_Version, Font_Song_9, Brush_Black, start_point2)
+            Gra.DrawString(action_area, Font_Song_9, Brush_Black, start_point3)
         ElseIf BackGround_Clor = cls_Color.Black Then
-            Gra.DrawString(kernal_Version, Frong_Song_9, Brush_White, start_point1)
-            Gra.DrawString(fortran_Version, Frong_Song_9, Brush_White, start_point2)
-            Gra.DrawString(action_area, Frong_Song_9, Brush_White, start_point3)
+            Gra.DrawString(kernal_Version, Font_Song_9, Brush_White, start_point1)
+            Gra.DrawString(fortran_Version, Font_Song_9, Brush_White, start_point2)
+            Gra.DrawString(action_area, Font_Song_9, Brush_White, start_point3)
         End If
     End Sub
 
@@ -79,11 +79,11 @@ Partial Module Module_2D_Plot
         ' Same colour rule as the version text: values outside 1 to 4 leave the labels undrawn,
         ' but the axis lines below are still drawn.
         If BackGround_Clor = cls_Color.White Or BackGround_Clor = cls_Color.Gray Or BackGround_Clor = cls_Color.Light_Blue Then
-            Gra.DrawString(x_area, Frong_Song_10, Brush_Black, start_point1)
-            Gra.DrawString(y_area, Frong_Song_10, Brush_Black, start_point2)
+            Gra.DrawString(x_area, Font_Song_10, Brush_Black, start_point1)
+            Gra.DrawString(y_area, Font_Song_10, Brush_Black, start_point2)
         ElseIf BackGround_Clor = cls_Color.Black Then
-            Gra.DrawString(x_area, Frong_Song_10, Brush_White, start_point1)
-            Gra.DrawString(y_area, Frong_Song_10, Brush_White, start_point2)
+            Gra.DrawString(x_area, Font_Song_10, Brush_White, start_point1)
+            Gra.DrawString(y_area, Font_Song_10, Brush_White, start_point2)
         End If
 
         ' Both arms are 50 px long from the corner (20, Wind_Hight - 20); the labels sit just past
